@@ -1,0 +1,57 @@
+Public Class 資料庫_資料庫壓縮作業
+
+    Private Sub 關閉退出_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 關閉退出.Click
+        Me.Close()
+    End Sub
+
+    Private Sub 資料庫_資料庫壓縮作業_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        開始壓縮.Focus()
+    End Sub
+
+    Private Sub 資料庫_資料庫壓縮作業_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub 開始壓縮_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 開始壓縮.Click
+        On Error GoTo Err1
+        Dim dbe As DAO.DBEngine = New DAO.DBEngine
+        ' The shared connection must be closed first, or Jet keeps database.ddb open and the
+        ' rename fails.
+        DataDB.Close()
+        開始壓縮.Enabled = False
+        關閉退出.Enabled = False
+        Me.Text = "資料庫正在壓縮中請梢後......"
+        Dim BString As String = RepString(Application.StartupPath)
+        Dim NewDB As String, OldDB As String
+        ' A root startup path such as "C:\" already ends in a backslash.
+        If StrRight(BString, 1) = "\" Then
+            NewDB = BString & "Bdatabase.ddb"
+            OldDB = BString & "database.ddb"
+        Else
+            NewDB = BString & "\Bdatabase.ddb"
+            OldDB = BString & "\database.ddb"
+        End If
+        ' The original file is moved aside because CompactDatabase writes to a destination that
+        ' must not already exist, so the compacted copy takes the original name.
+        Rename(OldDB, NewDB) '將原來database.ddb改成Bdatabase.ddb
+        dbe.CompactDatabase(NewDB, OldDB, , , )
+        Kill(NewDB)
+        If StrRight(BString, 1) = "\" Then
+            conn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RepString(BString) & "database.ddb"
+        Else
+            conn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RepString(BString) & "\database.ddb"
+        End If
+
+        DataDB = New OleDb.OleDbConnection(conn)
+        DataDB.Open()
+        MsgBox("資料庫壓縮作業已完成!", MsgBoxStyle.Information)
+        開始壓縮.Enabled = True
+        關閉退出.Enabled = True
+        Dispose()
+        Exit Sub
+Err1:
+        MsgBox(Err.Description)
+        DataDB = New OleDb.OleDbConnection(conn)
+        DataDB.Open()
+    End Sub
+End Class
