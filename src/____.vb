@@ -10,7 +10,7 @@ Module 共用模組
     Public DataDB As OleDbConnection
     Public 選擇印表機 As String
     Public SQL As String
-    Public 使用者代號 As String
+    Public 使用者代號 As String = ""
     Public 帳本編號 As Double
     Public Const dbDouble As Integer = 7
     Public 列印X軸偏移 As Double
