@@ -28,4 +28,21 @@ Public Class CustomerListTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TheNameSearchNarrowsAsYouTypeAndColumnWidthsAreKeptOrReset()
+        NewDatabase(TwoClasses)
+        Ui.Run(Sub()
+                   Dim Main As 主畫面_郵寄小幫手 = Start()
+                   Main.客戶名稱查詢.Text = "王"
+                   Raise(Main.客戶名稱查詢, "OnKeyUp", New KeyEventArgs(Keys.A))
+                   Assert.Equal("C001 C003", Ids(Main.資料顯示))
+                   Main.資料顯示.Columns("CV_NAME").Width = 150
+                   Main.Close()
+                   Main = Start()
+                   Assert.Equal(150, Main.資料顯示.Columns("CV_NAME").Width)
+                   Main.回復預設的欄位寬度.PerformClick()
+                   Assert.Equal(280, Main.資料顯示.Columns("CV_NAME").Width)
+               End Sub)
+    End Sub
+
 End Class

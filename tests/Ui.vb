@@ -13,7 +13,9 @@ Public Module Ui
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private UiThread As Thread
     Private ReadOnly Pending As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
-    Private WithEvents Poll As System.Windows.Forms.Timer
+    Private Marshal As Control
+    Private Ticker As Threading.Timer
+    Private Posted As Integer
     Private Failure As Exception
     Public Messages As New List(Of String)
 
@@ -40,14 +42,16 @@ Public Module Ui
                      Failure = Nothing
                      Messages.Clear()
                      Pending.Clear()
-                     If Poll Is Nothing Then Poll = New System.Windows.Forms.Timer With {.Interval = 50}
-                     Poll.Start()
+                     If Marshal Is Nothing Then
+                         Marshal = New Control
+                         Marshal.CreateControl()
+                         Ticker = New Threading.Timer(AddressOf Post, Nothing, 50, 50)
+                     End If
                      Try
                          Body()
                      Catch ex As Exception
                          If Failure Is Nothing Then Failure = ex
                      Finally
-                         Poll.Stop()
                          For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
                              Open.Close()
                          Next
@@ -108,7 +112,32 @@ Public Module Ui
             End Sub))
     End Sub
 
-    Private Sub Poll_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Poll.Tick
+    ''' <summary>
+    ''' Calls a control's protected On... method, as the input that raises it would.
+    ''' </summary>
+    Public Sub Raise(ByVal Target As Object, ByVal Method As String, ByVal Args As EventArgs)
+        Target.GetType().GetMethod(Method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {Args.GetType()}, Nothing).Invoke(Target, {Args})
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the main window's toolbar button whose text is Text.
+    ''' </summary>
+    Public Sub ClickToolbar(ByVal Main As 主畫面_郵寄小幫手, ByVal Text As String)
+        For Each Button As ToolBarButton In Main.工具列.Buttons
+            If Button.Text = Text Then Raise(Main.工具列, "OnButtonClick", New ToolBarButtonClickEventArgs(Button)) : Exit Sub
+        Next
+        Throw New Exception("No toolbar button " & Text)
+    End Sub
+
+    ''' <summary>
+    ''' Posted from a timer thread, so that it runs inside whatever modal loop the program is in.
+    ''' </summary>
+    Private Sub Post(ByVal State As Object)
+        If Pending.Count > 0 AndAlso Interlocked.Exchange(Posted, 1) = 0 Then Marshal.BeginInvoke(New MethodInvoker(AddressOf Check))
+    End Sub
+
+    Private Sub Check()
+        Posted = 0
         If Pending.Count = 0 Then Exit Sub
         For Each Open As Form In Application.OpenForms
             If Open.Visible AndAlso Pending.Peek().Key(Open) Then
