@@ -404,7 +404,7 @@ Public Class 主畫面_郵寄小幫手
             ' stays in step without a reload.
             If SQL_Cmd.ExecuteNonQuery = 1 Then
 
-                資料顯示.Rows.RemoveAt(資料顯示.CurrentCell.RowIndex)
+                dv.Delete(資料顯示.CurrentCell.RowIndex)
                 SQL_Cmd.Dispose()
 
             End If

@@ -124,7 +124,7 @@ Public Class 基本資料_客戶類別設定
             ' The grid row is removed only when exactly one record was deleted, so the list stays
             ' the same as the table without a reload.
             If Com.ExecuteNonQuery = 1 Then
-                資料顯示.Rows.RemoveAt(資料顯示.CurrentCell.RowIndex)
+                dv.Delete(資料顯示.CurrentCell.RowIndex)
                 Com.Dispose()
             End If
         End If
