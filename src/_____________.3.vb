@@ -2,8 +2,8 @@ Imports System.Data.OleDb
 Public Class 基本資料_客戶類別新增視窗
 
     Private Sub 關閉退出_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 關閉退出.Click
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     ''' <summary>

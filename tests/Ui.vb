@@ -59,7 +59,7 @@ Public Module Ui
                          Done.Set()
                      End Try
                  End Sub)
-        If Not Done.Wait(120000) Then Throw New TimeoutException("The UI did not finish")
+        If Not Done.Wait(30000) Then Throw New TimeoutException("The UI did not finish; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & If(f.Visible, "", " (hidden)"))) & "; waiting for " & Pending.Count & "; messages: " & String.Join(" / ", Messages) & "; " & If(Failure Is Nothing, "", Failure.ToString()))
         If Failure IsNot Nothing Then Throw New Exception(Failure.ToString())
     End Sub
 
