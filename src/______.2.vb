@@ -88,7 +88,7 @@ Public Class 記錄管理_記錄資料匯出
             LS = ""
             ' Every field is followed by a comma, so each line ends with one. Lines end with LF
             ' only, not CR LF.
-            For X = 1 To 8 Step 1
+            For X = 1 To 9 Step 1
                 LS = LS & A(X) & ","
             Next
             Print(1, LS & ControlChars.Lf)

@@ -47,6 +47,7 @@ Public Class 資料庫_資料庫壓縮作業
         MsgBox("資料庫壓縮作業已完成!", MsgBoxStyle.Information)
         開始壓縮.Enabled = True
         關閉退出.Enabled = True
+        Close()
         Dispose()
         Exit Sub
 Err1:

@@ -6,6 +6,7 @@ Public Class PickerTests
         Ui.Run(Sub()
                    Dim Main As 主畫面_郵寄小幫手 = Start()
                    [When](Of 記錄管理_記錄資料匯出)(Sub(f)
+                                                f.記錄編號起.Text = ""
                                                 f.記錄編號止.Text = "C002"
                                                 f.客戶起倒三角.PerformClick()
                                                 Assert.Equal("C003", f.記錄編號起.Text)

@@ -12,7 +12,7 @@ Public Module Ui
 
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private UiThread As Thread
-    Private ReadOnly Pending As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Public ReadOnly Pending As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private Marshal As Control
     Private Ticker As Threading.Timer
     Private Posted As Integer
