@@ -259,6 +259,7 @@ Public Class 標籤設定_標籤列印位置修改
 
     Private Sub 關閉退出_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 關閉退出.Click
         ' Closes without writing anything, so the edits are discarded.
+        Me.Close()
         Me.Dispose()
     End Sub
 

@@ -317,10 +317,12 @@ Public Class 標籤設定_標籤列印位置新增
         If 標籤設定_標籤列印位置設定.資料顯示.Rows.Count > 0 Then
             標籤設定_標籤列印位置設定.讀取資料設定()
         End If
+        Me.Close()
         Me.Dispose()
     End Sub
 
     Private Sub 關閉退出_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 關閉退出.Click
+        Me.Close()
         Me.Dispose()
     End Sub
 
