@@ -56,6 +56,12 @@ Public Module Ui
                              Open.Close()
                          Next
                          If DataDB IsNot Nothing Then DataDB.Close()
+                         ' Each test starts with new forms, as a new start of the program would.
+                         Dim Forms As Object = Global.郵寄小幫手_郵寄標簽列印系統.My.MyProject.Forms
+                         For Each Field As Reflection.FieldInfo In Forms.GetType().GetFields()
+                             If Field.GetValue(Forms) IsNot Nothing Then DirectCast(Field.GetValue(Forms), Form).Dispose()
+                             Field.SetValue(Forms, Nothing)
+                         Next
                          Done.Set()
                      End Try
                  End Sub)
