@@ -19,4 +19,13 @@ Public Class StartTests
         Assert.True(IO.File.Exists(IO.Path.Combine(Folder, "DataBack", Replace(GetNowDate(), "/", "") & ".ddb")))
     End Sub
 
+    <Fact>
+    Public Sub TheStartTurnsAnIntegerLayoutFieldIntoADoubleKeepingItsValues()
+        NewDatabase("ALTER TABLE PAPER_SET DROP COLUMN LEFT_BORDER", "ALTER TABLE PAPER_SET ADD COLUMN LEFT_BORDER INTEGER", "INSERT INTO PAPER_SET (MAKE_NO, LEFT_BORDER) VALUES (1, 7)")
+        Ui.Run(Sub() Start())
+        Assert.Equal("DOUBLE", Query("SELECT type FROM pragma_table_info('PAPER_SET') WHERE name = 'LEFT_BORDER'"))
+        Query("INSERT INTO PAPER_SET (MAKE_NO) VALUES (2)")
+        Assert.Equal("7.0 0.0", Query("SELECT group_concat(LEFT_BORDER, ' ') FROM (SELECT LEFT_BORDER FROM PAPER_SET ORDER BY MAKE_NO)"))
+    End Sub
+
 End Class
