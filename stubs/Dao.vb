@@ -28,6 +28,14 @@ Namespace Global.dao
             Return Name.Replace("\", "/")
         End Function
 
+        ''' <summary>
+        ''' A connection, not yet open, to the database file Name; the OLE DB stand-in opens files
+        ''' this way too. As with Jet, a file that is not there fails to open instead of being created.
+        ''' </summary>
+        Friend Shared Function Connect(ByVal Name As String) As SqliteConnection
+            Return New SqliteConnection("Data Source=" & SqlitePath(Name) & ";FailIfMissing=True")
+        End Function
+
     End Class
 
     Public Class DBEngineClass
@@ -39,7 +47,7 @@ Namespace Global.dao
         Friend ReadOnly Connection As SqliteConnection
 
         Friend Sub New(ByVal Name As String)
-            Connection = New SqliteConnection("Data Source=" & DBEngine.SqlitePath(Name) & ";FailIfMissing=True")
+            Connection = DBEngine.Connect(Name)
             Connection.Open()
         End Sub
 

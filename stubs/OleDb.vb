@@ -10,15 +10,14 @@ Namespace Global.System.Data.OleDb
         Friend ReadOnly Connection As SqliteConnection
 
         ''' <summary>
-        ''' Only Data Source is read, with backslashes turned into slashes. As with Jet, a file that
-        ''' is not there fails to open instead of being created.
+        ''' Only Data Source is read, and the file is opened as the DAO stand-in opens it.
         ''' </summary>
         Public Sub New(ByVal ConnectionString As String)
             Dim Source As String = ""
             For Each Part As String In ConnectionString.Split(";"c)
                 If Part.Trim().StartsWith("Data Source=", StringComparison.OrdinalIgnoreCase) Then Source = Part.Substring(Part.IndexOf("="c) + 1).Trim()
             Next
-            Connection = New SqliteConnection("Data Source=" & Source.Replace("\", "/") & ";FailIfMissing=True")
+            Connection = Global.dao.DBEngine.Connect(Source)
         End Sub
 
         Public Sub Open()
