@@ -284,8 +284,8 @@ Public Class 標籤設定_標籤列印位置新增
         SQL = SQL & Str(CVal(紙張縱向間距.Text)) & ","
         SQL = SQL & Str(CVal(郵遞區號X位置.Text)) & ","
         SQL = SQL & Str(CVal(郵遞區號Y位置.Text)) & ",'"    ' 郵遞區號寫入資料
-        ' The font name and size for each text block are fixed literals here. They are not read
-        ' from the form.
+        ' The font name for each text block is a fixed literal here. The sizes start at 12 and
+        ' take the chosen 字體大小 after the INSERT.
         SQL = SQL & "標楷體',"
         SQL = SQL & "12,"
         SQL = SQL & Str(CVal(記錄名稱X位置.Text)) & ","
@@ -312,6 +312,13 @@ Public Class 標籤設定_標籤列印位置新增
         cmd = New OleDb.OleDbCommand(SQL, DataDB)
         ' The name goes in as a parameter, so quotes in it cannot break the statement.
         cmd.Parameters.AddWithValue("@PAPER_NAME", 紙張格式名稱.Text)
+        cmd.ExecuteNonQuery()
+        ' As in the edit window, the chosen 字體大小 sets all four font sizes.
+        cmd = New OleDb.OleDbCommand("UPDATE PAPER_SET SET POSTAL_FONT_SIZE = ?,NAME_FONT_SIZE = ?,ADDRESS_FONT_SIZE = ?,COMPANY_FONT_SIZE = ? WHERE MAKE_NO = ?", DataDB)
+        For Each Field As String In {"@POSTAL_FONT_SIZE", "@NAME_FONT_SIZE", "@ADDRESS_FONT_SIZE", "@COMPANY_FONT_SIZE"}
+            cmd.Parameters.AddWithValue(Field, CVal(字體大小.Text))
+        Next
+        cmd.Parameters.AddWithValue("@MAKE_NO", NodeNo)
         cmd.ExecuteNonQuery()
         標籤設定_標籤列印位置設定.LoadPaperSet(NodeNo)
         If 標籤設定_標籤列印位置設定.資料顯示.Rows.Count > 0 Then

@@ -13,7 +13,7 @@ Public Class LabelTests
     End Function
 
     <Fact>
-    Public Sub TheLayoutListPreviewsTheSelectedLayoutAndAddsOneWithAName()
+    Public Sub TheLayoutListPreviewsTheSelectedLayoutAndAddsOneWithANameAndTheChosenFontSize()
         NewDatabase(TwoAcross)
         Ui.Run(Sub()
                    Dim Main As 主畫面_郵寄小幫手 = Start()
@@ -33,13 +33,14 @@ Public Class LabelTests
                                                     f.紙張格式名稱.Text = "三欄"
                                                     f.橫向列印張數.Text = "3"
                                                     f.縱向列印張數.Text = "8"
+                                                    f.字體大小.Text = "16"
                                                     f.存入離開.PerformClick()
                                                 End Sub)
                    Answer()
                    ClickToolbar(Main, "標籤設定")
                    Assert.Equal({"紙張格式名稱不可為空白!"}, Messages)
                End Sub)
-        Assert.Equal("2|三欄|3|8", Query("SELECT MAKE_NO || '|' || PAPER_NAME || '|' || CRABWISE_COUNT || '|' || VERTICAL_COUNT FROM PAPER_SET WHERE MAKE_NO = 2"))
+        Assert.Equal("2|三欄|3|8|16|16|16|16", Query("SELECT MAKE_NO || '|' || PAPER_NAME || '|' || CRABWISE_COUNT || '|' || VERTICAL_COUNT || '|' || POSTAL_FONT_SIZE || '|' || NAME_FONT_SIZE || '|' || ADDRESS_FONT_SIZE || '|' || COMPANY_FONT_SIZE FROM PAPER_SET WHERE MAKE_NO = 2"))
     End Sub
 
     <Fact>
