@@ -615,7 +615,7 @@ Public Class 標籤列印_標籤列印作業
             ' 張數計算
             PaperWCount = PaperWCount + 1      '橫數增加已用
             ' Moves on after each record: past the last column the row advances, and past the last
-            ' row a new page is started and both counters return to 0.
+            ' row both counters return to 0 and, when another label follows, a new page is started.
             If PaperWCount >= PaperW Then
                 '列印完畢後轉入換頁
                 PaperWCount = 0
@@ -623,7 +623,7 @@ Public Class 標籤列印_標籤列印作業
                 If PaperHCount >= PaperH Then
                     PaperWCount = 0             ' 清除已用
                     PaperHCount = 0
-                    PrintShow.NewPageP()       ' 新增正面頁面
+                    If I < 資料顯示.Rows.Count - 1 Then PrintShow.NewPageP() ' 新增正面頁面
                 End If
             End If
 

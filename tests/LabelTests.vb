@@ -73,7 +73,7 @@ Public Class LabelTests
     End Sub
 
     <Fact>
-    Public Sub PreviewPutsOneLabelForEachCustomerInItsPlaceWithANewPageAfterEachFullSheet()
+    Public Sub PreviewPutsOneLabelForEachCustomerInItsPlaceWithNoBlankPageAfterARangeThatFillsItsLastSheet()
         NewDatabase(CustomerListTests.TwoClasses.Concat({TwoAcross}).ToArray())
         Ui.Run(Sub()
                    Dim Main As 主畫面_郵寄小幫手 = Start()
@@ -88,7 +88,8 @@ Public Class LabelTests
                    [When](Of PrintShow)(Sub(f)
                                             Assert.Equal({"1:475,79:(C001)王小明 鈞啟", "2:119,79:(C002)陳大華 鈞啟", "2:475,79:(C003)王美麗 鈞啟"}, Commands(f.指令記錄表, "PrintString").Where(Function(c) c.EndsWith("鈞啟")).ToArray())
                                             Assert.Equal({"1:396,20:", "2:40,20:", "2:396,20:"}, Commands(f.指令記錄表, "Line").ToArray())
-                                            Assert.Equal("共 3 頁 之 第 1 頁", f.頁數顯示.Text)
+                                            Assert.Equal("共 2 頁 之 第 1 頁", f.頁數顯示.Text)
+                                            Assert.Equal("2", f.終止頁數.Text)
                                             f.關閉.PerformClick()
                                         End Sub)
                    ClickToolbar(Main, "標籤列印")

@@ -16,15 +16,15 @@ Public Class PrintShowTests
                                             End Sub)
                    [When](Of PrintShow)(Sub(f)
                                             Dim Pages As New List(Of String)
-                                            For Each Button As ToolStripButton In {f.最後頁, f.上一頁, f.最前頁, f.下一頁, f.下一頁, f.下一頁}
+                                            For Each Button As ToolStripButton In {f.最後頁, f.上一頁, f.下一頁, f.下一頁, f.最前頁}
                                                 Button.PerformClick()
                                                 Pages.Add(f.頁數顯示.Text)
                                             Next
-                                            Assert.Equal({"共 3 頁 之 第 3 頁", "共 3 頁 之 第 2 頁", "共 3 頁 之 第 1 頁", "共 3 頁 之 第 2 頁", "共 3 頁 之 第 3 頁", "共 3 頁 之 第 3 頁"}, Pages)
+                                            Assert.Equal({"共 2 頁 之 第 2 頁", "共 2 頁 之 第 1 頁", "共 2 頁 之 第 2 頁", "共 2 頁 之 第 2 頁", "共 2 頁 之 第 1 頁"}, Pages)
                                             Dim Printers As ToolStripComboBox = f.功能框.Items("印表機")
                                             Printers.SelectedIndex = Printers.Items.IndexOf("PDF")
                                             f.起始頁數.SelectedIndex = 1
-                                            f.終止頁數.SelectedIndex = 2
+                                            f.終止頁數.SelectedIndex = 1
                                             f.列印.PerformClick()
                                             f.關閉.PerformClick()
                                         End Sub)
@@ -39,7 +39,7 @@ Public Class PrintShowTests
         Assert.NotNull(Printed)
         Threading.Thread.Sleep(1000)
         Dim Info As Process = Process.Start(New ProcessStartInfo("pdfinfo", """" & Printed & """") With {.RedirectStandardOutput = True, .UseShellExecute = False})
-        Assert.Matches("Pages:\s+2\s", Info.StandardOutput.ReadToEnd())
+        Assert.Matches("Pages:\s+1\s", Info.StandardOutput.ReadToEnd())
     End Sub
 
 End Class
