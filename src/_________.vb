@@ -72,6 +72,7 @@ Public Class 主畫面_郵寄小幫手
 
         FileDirectory = New DirectoryInfo(CopyFolder & "DataBack")
         FilesList = FileDirectory.GetFiles("*.ddb", System.IO.SearchOption.TopDirectoryOnly)
+        Array.Sort(FilesList, Function(A, B) String.CompareOrdinal(A.Name, B.Name))
         For Each SourceList In FilesList
             '建立查詢檔案的列表
             檔案列表.Items.Add(SourceList.Name)
@@ -79,9 +80,9 @@ Public Class 主畫面_郵寄小幫手
         ' Slashes are stripped from the date so it can be used as a file name. Every run on the
         ' same day maps to the same backup file.
         DataDBCopyFile = CopyFolder & "DataBack\" & Replace(GetNowDate(), "/", "") & ".ddb"
-        ' With more than seven backups, indices Count-7 down to 0 are deleted, in the order
-        ' GetFiles returned them. For example, 9 files delete indices 2, 1 and 0, which leaves 6
-        ' plus today's copy, 7 in all.
+        ' With more than seven backups, indices Count-7 down to 0 are deleted, in name order,
+        ' which is date order. For example, 9 files delete indices 2, 1 and 0, the three oldest,
+        ' which leaves 6 plus today's copy, 7 in all.
         If 檔案列表.Items.Count > 7 Then
             '超過七個檔案的時候會刪除它
             For ForDBCount = 檔案列表.Items.Count - 7 To 0 Step -1

@@ -28,4 +28,20 @@ Public Class StartTests
         Assert.Equal("7.0 0.0", Query("SELECT group_concat(LEFT_BORDER, ' ') FROM (SELECT LEFT_BORDER FROM PAPER_SET ORDER BY MAKE_NO)"))
     End Sub
 
+    <Fact>
+    Public Sub TheStartKeepsTheNewestBackupsAndRemovesTheOldestWhateverOrderTheyWereMadeIn()
+        NewDatabase()
+        Dim Backups As String = IO.Path.Combine(Folder, "DataBack")
+        IO.Directory.CreateDirectory(Backups)
+        For Each Age As Integer In {4, 9, 1, 6, 2, 8, 3, 7, 5}
+            IO.File.WriteAllText(IO.Path.Combine(Backups, Format(Date.Today.AddDays(-Age), "yyyyMMdd") & ".ddb"), "")
+        Next
+        Ui.Run(Sub() Start())
+        Dim Kept As New List(Of String)
+        For Age As Integer = 0 To 6
+            Kept.Add(Format(Date.Today.AddDays(-Age), "yyyyMMdd") & ".ddb")
+        Next
+        Assert.Equal(Kept.OrderBy(Function(Name) Name), IO.Directory.GetFiles(Backups).Select(Function(File) IO.Path.GetFileName(File)).OrderBy(Function(Name) Name))
+    End Sub
+
 End Class
