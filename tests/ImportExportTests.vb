@@ -2,18 +2,25 @@ Public Class ImportExportTests
 
     Private Shared ReadOnly CsvFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "customers.csv")
 
+    ''' <summary>
+    ''' Imports CsvFile through the main window's 記錄資料匯入.
+    ''' </summary>
+    Private Shared Sub Import(ByVal Main As 主畫面_郵寄小幫手)
+        [When](Of 記錄管理_記錄資料匯入)(Sub(f)
+                                     f.匯入檔案名稱.Text = CsvFile
+                                     f.資料匯入.PerformClick()
+                                 End Sub)
+        Answer()
+        Main.記錄資料匯入.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub ImportAddsNewIdsAndUpdatesKnownOnes()
         NewDatabase(CustomerListTests.TwoClasses)
         IO.File.WriteAllText(CsvFile, "C001,王大明,,臺北市中正區,100,,A,親友,老朋友," & vbLf & "C020,""林小芳"",芳記,高雄市鹽埕區,803,,B,廠商,新客戶," & vbLf)
         Ui.Run(Sub()
                    Dim Main As 主畫面_郵寄小幫手 = Start()
-                   [When](Of 記錄管理_記錄資料匯入)(Sub(f)
-                                                f.匯入檔案名稱.Text = CsvFile
-                                                f.資料匯入.PerformClick()
-                                            End Sub)
-                   Answer()
-                   Main.記錄資料匯入.PerformClick()
+                   Import(Main)
                    Assert.Equal({"資料匯入完成!"}, Messages)
                    Assert.True(Main.Enabled)
                    Assert.Equal("C001 C002 C003 C020", CustomerListTests.Ids(Main.資料顯示))
@@ -39,12 +46,7 @@ Public Class ImportExportTests
                    Assert.Equal("C002,陳大華,大華公司,臺中市中區,400,,B,廠商,常客,", IO.File.ReadAllLines(CsvFile)(0))
                    Assert.Equal(2, IO.File.ReadAllLines(CsvFile).Length)
                    Query("UPDATE CUSTOMS SET CV_NOTE = ''")
-                   [When](Of 記錄管理_記錄資料匯入)(Sub(f)
-                                                f.匯入檔案名稱.Text = CsvFile
-                                                f.資料匯入.PerformClick()
-                                            End Sub)
-                   Answer()
-                   Main.記錄資料匯入.PerformClick()
+                   Import(Main)
                End Sub)
         Assert.Equal("常客", Query("SELECT CV_NOTE FROM CUSTOMS WHERE CV_ID = 'C002'"))
     End Sub
