@@ -87,8 +87,8 @@ Public Class 標籤設定_標籤列印位置設定
 
     End Sub
     ''' <summary>
-    ''' Fills the grid with all formats ordered by MAKE_NO. When MAKE_NO is nonzero, that row is
-    ''' selected again. If no row matches, the selection is left unchanged.
+    ''' Fills the grid with all formats ordered by MAKE_NO. When MAKE_NO is nonzero, that row becomes
+    ''' the current row again. If no row matches, the current row is left unchanged.
     ''' </summary>
     Sub LoadPaperSet(ByVal MAKE_NO As Double)
         Dim X As Integer
@@ -110,7 +110,7 @@ Public Class 標籤設定_標籤列印位置設定
         If MAKE_NO = 0 Then Exit Sub '不用定位到原來位置
         For X = 0 To 資料顯示.Rows.Count - 1
             If CVal(資料顯示.Rows(X).Cells("序").Value) = MAKE_NO Then
-                資料顯示.Rows(X).Cells("格式名稱").Selected = True
+                資料顯示.CurrentCell = 資料顯示.Rows(X).Cells("格式名稱")
                 Exit Sub
             End If
         Next

@@ -25,6 +25,7 @@ Public Class LabelTests
                                                     f.資料新增.PerformClick()
                                                     Assert.Equal(2, f.資料顯示.Rows.Count)
                                                     Assert.True(f.資料顯示.Rows(1).Cells("格式名稱").Selected)
+                                                    Assert.Equal("3", f.橫向列印張數.Text)
                                                     Assert.True(f.Enabled)
                                                     f.關閉退出.PerformClick()
                                                 End Sub)
