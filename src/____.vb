@@ -205,6 +205,8 @@ Module 共用模組
                 If NowLen > RegLen Then
                     PrepareStr = Mid(PrepareStr, 1, Len(PrepareStr) - 1)
                     NowPos = NowPos - 1
+                    ' The character is read again on the next pass, so the pass is not counted.
+                    PrepareLen = PrepareLen - 1
                     NowLen = NowLen - 2
                 End If
                 NowLine = NowLine + 1
@@ -775,8 +777,7 @@ Module 共用模組
     ''' <summary>
     ''' Builds JScript escape-style text. Characters above 255 become "%u" plus hex, and other
     ''' characters outside the kept set become "%" plus hex. For example, "A中 ." gives
-    ''' "A%u4e2d%20.". Convert.ToString adds no padding, so the number of hex digits follows the
-    ''' value.
+    ''' "A%u4e2d%20.". The hex is padded to four or two digits, as unescape reads it.
     ''' </summary>
     Public Function StringToUtf8Code(ByVal InputString As String) As String
         On Error Resume Next
@@ -785,13 +786,13 @@ Module 共用模組
         For ItemLen As Integer = 1 To Len(InputString)
             CharCode = AscW(Mid(InputString, ItemLen, 1))
             If CharCode > 255 Then
-                StringToUtf8Code = StringToUtf8Code & "%u" & Convert.ToString(CharCode, 16)
+                StringToUtf8Code = StringToUtf8Code & "%u" & Convert.ToString(CharCode, 16).PadLeft(4, "0"c)
             Else
                 ' And binds tighter than Or, so only 0-9, A-Z, a-z and "." are kept as they are.
                 If CharCode >= 48 And CharCode <= 57 Or CharCode >= 65 And CharCode <= 90 Or CharCode >= 97 And CharCode <= 122 Or CharCode = 46 Then
                     StringToUtf8Code = StringToUtf8Code & Mid(InputString, ItemLen, 1)
                 Else
-                    StringToUtf8Code = StringToUtf8Code & "%" & Convert.ToString(CharCode, 16)
+                    StringToUtf8Code = StringToUtf8Code & "%" & Convert.ToString(CharCode, 16).PadLeft(2, "0"c)
                 End If
             End If
         Next

@@ -3,8 +3,9 @@ Public Class 記錄管理_記錄資料匯出
     Private Sub 檔案倒三角_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 檔案倒三角.Click
         檔案對話盒.Filter = ".CSV文字檔|*.csv"
         檔案對話盒.FileName = "*.csv"
-        檔案對話盒.ShowDialog()
-        匯出檔案名稱.Text = 檔案對話盒.FileName
+        If 檔案對話盒.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            匯出檔案名稱.Text = 檔案對話盒.FileName
+        End If
     End Sub
 
     Private Sub 記錄管理_記錄資料匯出_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
@@ -55,6 +56,10 @@ Public Class 記錄管理_記錄資料匯出
         Command.Parameters.AddWithValue("?", Trim(記錄編號起.Text))
         Command.Parameters.AddWithValue("?", Trim(記錄編號止.Text))
         DataReader = Command.ExecuteReader()
+        ' An error while the file is opened or written jumps to 匯出結束, which still closes the
+        ' reader and the file and enables the buttons, and shows the error instead of the
+        ' completion message.
+        On Error GoTo 匯出結束
         ' Output mode creates the file or overwrites it. The file number 1 is used again by Print
         ' and FileClose.
         FileOpen(1, DN, OpenMode.Output, , )
@@ -93,6 +98,7 @@ Public Class 記錄管理_記錄資料匯出
             Next
             Print(1, LS & ControlChars.Lf)
         End While
+匯出結束:
         DataReader.Close()
         FileClose(1)
         檔案倒三角.Enabled = True
@@ -100,6 +106,10 @@ Public Class 記錄管理_記錄資料匯出
         客戶止倒三角.Enabled = True
         資料匯出.Enabled = True
         關閉退出.Enabled = True
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         MsgBox("記錄資料匯出完成!", MsgBoxStyle.Information)
         Exit Sub
     End Sub

@@ -2,8 +2,10 @@ Public Class 記錄管理_記錄資料匯入
 
     Private Sub 資料匯入_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 資料匯入.Click
         ' Errors are skipped, so a line with fewer than nine fields leaves the missing fields as
-        ' the empty strings set just before they are read, instead of stopping the import.
+        ' the empty strings set just before they are read, instead of stopping the import. A
+        ' failed write is counted and reported at the end.
         On Error Resume Next
+        Dim 失敗筆數 As Integer = 0
         Dim FileData As String
         Dim arData(0 To 20) As String
         Dim cv_ID As String
@@ -25,16 +27,16 @@ Public Class 記錄管理_記錄資料匯入
         Dim OLDBcmd As OleDb.OleDbCommand
         Dim FileName As String
         FileName = Trim(匯入檔案名稱.Text)
-        Me.Close()
         ' File number 1 stays open for the whole loop and is released only by FileClose(1).
         FileOpen(1, FileName, OpenMode.Input)
         Dim OLDBrd As OleDb.OleDbDataReader
         Do While Not EOF(1)
             FileData = LineInput(1)
-            ' Quotes are removed before splitting, so a comma inside a quoted field still starts a
-            ' new field.
-            FileData = Replace(FileData, Chr(34), "") '去除雙引號
-            arData = Split(FileData, ",")
+            ' Only commas outside double quotes split fields; the quotes are removed afterwards.
+            arData = System.Text.RegularExpressions.Regex.Split(FileData, ",(?=(?:[^""]*""[^""]*"")*[^""]*$)")
+            For 欄位 As Integer = 0 To UBound(arData)
+                arData(欄位) = Replace(arData(欄位), Chr(34), "") '去除雙引號
+            Next
             ' These resets are needed because a failed arData read keeps the previous line's value
             ' otherwise.
             cv_ID = ""
@@ -58,7 +60,7 @@ Public Class 記錄管理_記錄資料匯入
             Me.Text = "正在記錄編號：" & Trim(cv_ID)
             ' Lines without both an ID and a name are skipped and write nothing.
             If Trim(cv_ID) <> "" And Trim(cv_NAME) <> "" Then
-                SQL = "SELECT * FROM CUSTOMS WHERE CV_ID = '" & RepString(cv_ID) & "'"
+                SQL = "SELECT * FROM CUSTOMS WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " AND CV_ID = '" & RepString(cv_ID) & "'"
                 OLDBcmd = New OleDb.OleDbCommand(SQL, DataDB)
                 OLDBrd = OLDBcmd.ExecuteReader
                 If Not OLDBrd.Read Then
@@ -95,7 +97,9 @@ Public Class 記錄管理_記錄資料匯入
                 OLDBrd.Close()
                 ' The SQL from whichever branch ran is executed here.
                 OLDBcmd = New OleDb.OleDbCommand(SQL, DataDB)
+                Err.Clear()
                 OLDBcmd.ExecuteNonQuery()
+                If Err.Number <> 0 Then 失敗筆數 = 失敗筆數 + 1
             End If
         Loop
         資料匯入.Enabled = True
@@ -103,15 +107,21 @@ Public Class 記錄管理_記錄資料匯入
         FileClose(1)
         ' The main list is reloaded only after the file is closed, so it shows every imported row.
         My.Forms.主畫面_郵寄小幫手.LoadCustomsList("")
-        MsgBox("資料匯入完成!", MsgBoxStyle.Information)
+        If 失敗筆數 > 0 Then
+            MsgBox("資料匯入完成，但有 " & 失敗筆數 & " 筆記錄無法寫入!", MsgBoxStyle.Exclamation)
+        Else
+            MsgBox("資料匯入完成!", MsgBoxStyle.Information)
+        End If
+        Me.Close()
         Me.Dispose()
     End Sub
 
     Private Sub 檔案倒三角_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 檔案倒三角.Click
         檔案對話盒.Filter = ".CSV文字檔|*.csv"
         檔案對話盒.FileName = "*.csv"
-        檔案對話盒.ShowDialog()
-        匯入檔案名稱.Text = 檔案對話盒.FileName
+        If 檔案對話盒.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            匯入檔案名稱.Text = 檔案對話盒.FileName
+        End If
         資料匯入.Focus()
     End Sub
 

@@ -19,6 +19,15 @@ Public Class ModuleTests
     Public Sub NamesOutsideBig5AreEscapedAndComeBack()
         Assert.Equal("王%u4eecA?", Utf8ToBig5("王们A?"))
         Assert.Equal("王们A?", Big5ToUtf8(Utf8ToBig5("王们A?")))
+        Assert.Equal("Vi%u1ec7t%u01a1", Utf8ToBig5("Việtơ"))
+        Assert.Equal("Việtơ", Big5ToUtf8(Utf8ToBig5("Việtơ")))
+    End Sub
+
+    <Fact>
+    Public Sub WrappedTextKeepsEveryLineAfterSeveralCharactersOverflowALineEnd()
+        Assert.Equal("A中中", GetStrLine("A" & StrDup(12, "中") & "Z", 6, 1))
+        Assert.Equal("中中中", GetStrLine("A" & StrDup(12, "中") & "Z", 6, 4))
+        Assert.Equal("中Z", GetStrLine("A" & StrDup(12, "中") & "Z", 6, 5))
     End Sub
 
     <Fact>
