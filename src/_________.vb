@@ -116,8 +116,8 @@ Public Class 主畫面_郵寄小幫手
 
         On Error Resume Next
         ' The flag is written before the schema statements run, so they are tried once only, even
-        ' if one of them fails.
-        If CVal(GetAdminSystemSet("版本檢查", 1)) <> 1 Then
+        ' if one of them fails. A database without the flag reads 0, so its first start runs them.
+        If CVal(GetAdminSystemSet("版本檢查", 0)) <> 1 Then
 
             WriteAdminSystemSet("版本檢查", 1)
 

@@ -572,15 +572,15 @@ Public Class 標籤列印_標籤列印作業
             If 列印時加印方框.Checked Then
                 ' The frame runs one horizontal and one vertical spacing from the label's origin,
                 ' so it outlines the whole label pitch rather than the printed text.
-                PrintShow.LineP(TopBorder + RangeXTotal, LeftBorder + RangeYTotal, _
-                                TopBorder + RangeXTotal + LeftRange, LeftBorder + RangeYTotal + TopRange, &HAAAAAA, "B")
+                PrintShow.LineP(LeftBorder + RangeXTotal, TopBorder + RangeYTotal, _
+                                LeftBorder + RangeXTotal + LeftRange, TopBorder + RangeYTotal + TopRange, &HAAAAAA, "B")
             End If
 
             ' 列印郵遞區號
             PrintShow.SetFont("標楷體", CVal(郵遞區號文字大小.Text))
 
             If 列印郵遞區號.Checked Then
-                PrintShow.PrintP(TopBorder + CVal(郵遞區號X位置.Text) * 公釐 + RangeXTotal, LeftBorder + CVal(郵遞區號Y位置.Text) * 公釐 + RangeYTotal, Trim(sPostalCode))
+                PrintShow.PrintP(LeftBorder + CVal(郵遞區號X位置.Text) * 公釐 + RangeXTotal, TopBorder + CVal(郵遞區號Y位置.Text) * 公釐 + RangeYTotal, Trim(sPostalCode))
             End If
 
 
@@ -594,7 +594,7 @@ Public Class 標籤列印_標籤列印作業
                 ' Each slash-separated part of the address is printed on its own line, 19 units
                 ' below the previous one. An address without a slash prints as a single line.
                 For MySplitCount = 0 To UBound(MySplitSub)
-                    PrintShow.PrintP(TopBorder + CVal(聯絡地址X位置.Text) * 公釐 + RangeXTotal, LeftBorder + CVal(聯絡地址Y位置.Text) * 公釐 + RangeYTotal + (MySplitCount * 19), Trim(MySplitSub(MySplitCount)))
+                    PrintShow.PrintP(LeftBorder + CVal(聯絡地址X位置.Text) * 公釐 + RangeXTotal, TopBorder + CVal(聯絡地址Y位置.Text) * 公釐 + RangeYTotal + (MySplitCount * 19), Trim(MySplitSub(MySplitCount)))
                 Next
 
 
@@ -604,11 +604,12 @@ Public Class 標籤列印_標籤列印作業
             PrintShow.SetFont("標楷體", CVal(記錄名稱文字大小.Text))
             If 列印記錄名稱.Checked Then
                 ' A fixed suffix is appended after the name on every label.
-                PrintShow.PrintP(TopBorder + CVal(記錄名稱X位置.Text) * 公釐 + RangeXTotal, LeftBorder + CVal(記錄名稱Y位置.Text) * 公釐 + RangeYTotal, Trim(sWriteName) + " 鈞啟")
+                PrintShow.PrintP(LeftBorder + CVal(記錄名稱X位置.Text) * 公釐 + RangeXTotal, TopBorder + CVal(記錄名稱Y位置.Text) * 公釐 + RangeYTotal, Trim(sWriteName) + " 鈞啟")
             End If
 
             ' 列印公司名稱
-            PrintShow.PrintP(TopBorder + CVal(公司名稱X位置.Text) * 公釐 + RangeXTotal, LeftBorder + CVal(公司名稱Y位置.Text) * 公釐 + RangeYTotal, Trim(sCompanyName))
+            PrintShow.SetFont("標楷體", CVal(公司名稱文字大小.Text))
+            PrintShow.PrintP(LeftBorder + CVal(公司名稱X位置.Text) * 公釐 + RangeXTotal, TopBorder + CVal(公司名稱Y位置.Text) * 公釐 + RangeYTotal, Trim(sCompanyName))
             '--------------範圍設定結束----------------------
 
 

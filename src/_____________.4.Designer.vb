@@ -558,7 +558,7 @@ Partial Class 標籤設定_標籤列印位置修改
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 16)
         Me.Label2.TabIndex = 385
-        Me.Label2.Text = "紙張的上邊界："
+        Me.Label2.Text = "紙張的左邊界："
         '
         'Label1
         '
@@ -568,7 +568,7 @@ Partial Class 標籤設定_標籤列印位置修改
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 16)
         Me.Label1.TabIndex = 384
-        Me.Label1.Text = "紙張的左邊界："
+        Me.Label1.Text = "紙張的上邊界："
         '
         '列印聯絡地址
         '

@@ -475,7 +475,7 @@ Partial Class 標籤設定_標籤列印位置新增
         Me.列印記錄編號記錄名稱後方.Name = "列印記錄編號記錄名稱後方"
         Me.列印記錄編號記錄名稱後方.Size = New System.Drawing.Size(219, 20)
         Me.列印記錄編號記錄名稱後方.TabIndex = 17
-        Me.列印記錄編號記錄名稱後方.Text = "列印記錄編號記錄名稱前方"
+        Me.列印記錄編號記錄名稱後方.Text = "列印記錄編號記錄名稱後方"
         Me.列印記錄編號記錄名稱後方.UseVisualStyleBackColor = True
         '
         '列印記錄編號記錄名稱前方
@@ -486,7 +486,7 @@ Partial Class 標籤設定_標籤列印位置新增
         Me.列印記錄編號記錄名稱前方.Name = "列印記錄編號記錄名稱前方"
         Me.列印記錄編號記錄名稱前方.Size = New System.Drawing.Size(219, 20)
         Me.列印記錄編號記錄名稱前方.TabIndex = 18
-        Me.列印記錄編號記錄名稱前方.Text = "列印記錄編號記錄名稱後方"
+        Me.列印記錄編號記錄名稱前方.Text = "列印記錄編號記錄名稱前方"
         Me.列印記錄編號記錄名稱前方.UseVisualStyleBackColor = True
         '
         'Label6
@@ -537,7 +537,7 @@ Partial Class 標籤設定_標籤列印位置新增
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 16)
         Me.Label2.TabIndex = 385
-        Me.Label2.Text = "紙張的上邊界："
+        Me.Label2.Text = "紙張的左邊界："
         '
         'Label1
         '
@@ -547,7 +547,7 @@ Partial Class 標籤設定_標籤列印位置新增
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 16)
         Me.Label1.TabIndex = 384
-        Me.Label1.Text = "紙張的左邊界："
+        Me.Label1.Text = "紙張的上邊界："
         '
         '列印聯絡地址
         '

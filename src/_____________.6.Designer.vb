@@ -713,7 +713,7 @@ Partial Class 標籤設定_標籤列印位置設定
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(120, 16)
         Me.Label2.TabIndex = 334
-        Me.Label2.Text = "紙張的上邊界："
+        Me.Label2.Text = "紙張的左邊界："
         '
         'Label1
         '
@@ -723,7 +723,7 @@ Partial Class 標籤設定_標籤列印位置設定
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 16)
         Me.Label1.TabIndex = 333
-        Me.Label1.Text = "紙張的左邊界："
+        Me.Label1.Text = "紙張的上邊界："
         '
         '客戶名稱框
         '

@@ -841,8 +841,8 @@ Public Class 標籤設定_標籤列印位置設定
         標籤間隔X = CVal(Me.紙張橫向間距.Text) * 公釐
         標籤間隔Y = CVal(Me.紙張縱向間距.Text) * 公釐
 
-        公差_X = CVal(Me.紙張上邊界.Text) * 公釐
-        公差_Y = CVal(Me.紙張左邊界.Text) * 公釐
+        公差_X = CVal(Me.紙張左邊界.Text) * 公釐
+        公差_Y = CVal(Me.紙張上邊界.Text) * 公釐
 
         起點_X = 0
         起點_Y = 0
@@ -883,8 +883,8 @@ Public Class 標籤設定_標籤列印位置設定
             If 列印聯絡地址.Checked = True Then
                 Me.PrintP(公差_X + (CVal(聯絡地址X位置.Text) * 公釐) + 起點_X, 公差_Y + (CVal(聯絡地址Y位置.Text) * 公釐) + 起點_Y, "聯絡地址")
             End If
-            ' No SetFont follows this one, so the company name below is drawn at the record-name
-            ' size. It is drawn only when 列印記錄名稱 is checked.
+            ' The company name below has its own SetFont. It is drawn only when 列印記錄名稱 is
+            ' checked.
             Me.SetFont("標楷體", CVal(記錄名稱文字大小.Text))
             If 列印記錄名稱.Checked = True Then
                 If 列印記錄編號記錄名稱前方.Checked Then
@@ -901,6 +901,7 @@ Public Class 標籤設定_標籤列印位置設定
                 ' With both number options checked, the text is "(記錄編號)記錄名稱(記錄編號) 鈞啟". With
                 ' neither, it is "記錄名稱 鈞啟".
                 Me.PrintP(公差_X + (CVal(記錄名稱X位置.Text) * 公釐) + 起點_X, 公差_Y + (CVal(記錄名稱Y位置.Text) * 公釐) + 起點_Y, Trim(番號記錄) & "記錄名稱" & Trim(番號記錄後) & " 鈞啟")
+                Me.SetFont("標楷體", CVal(公司名稱文字大小.Text))
                 Me.PrintP(公差_X + (CVal(公司名稱X位置.Text) * 公釐) + 起點_X, 公差_Y + (CVal(公司名稱Y位置.Text) * 公釐) + 起點_Y, "公司名稱")
             End If
             計數器_橫列 = 計數器_橫列 + 1

@@ -1,6 +1,6 @@
 Public Class LabelTests
 
-    Public Shared ReadOnly TwoAcross As String = "INSERT INTO PAPER_SET VALUES ('',0,1,'兩欄',10,5,2,1,90,40,5,5,'標楷體',12,20,15,'標楷體',12,5,25,'標楷體',12,1,0,0,1,1,1,20,20,'標楷體',12)"
+    Public Shared ReadOnly TwoAcross As String = "INSERT INTO PAPER_SET VALUES ('',0,1,'兩欄',10,5,2,1,90,40,5,5,'標楷體',12,20,15,'標楷體',12,5,25,'標楷體',12,1,0,0,1,1,1,20,20,'標楷體',10)"
 
     ''' <summary>
     ''' The queued PrintShow commands of one kind, as "page:X,Y:content".
@@ -12,6 +12,13 @@ Public Class LabelTests
         Next
     End Function
 
+    ''' <summary>
+    ''' The text of the label just left of Box on the same line, as the user reads it.
+    ''' </summary>
+    Public Shared Function Caption(ByVal Box As Control) As String
+        Return Box.Parent.Controls.OfType(Of Label)().Where(Function(l) Math.Abs(l.Top - Box.Top) < 10 AndAlso l.Left < Box.Left).OrderBy(Function(l) Box.Left - l.Left).First().Text
+    End Function
+
     <Fact>
     Public Sub TheLayoutListPreviewsTheSelectedLayoutAndAddsOneWithANameAndTheChosenFontSize()
         NewDatabase(TwoAcross)
@@ -19,8 +26,10 @@ Public Class LabelTests
                    Dim Main As 主畫面_郵寄小幫手 = Start()
                    [When](Of 標籤設定_標籤列印位置設定)(Sub(f)
                                                     Assert.Equal("兩欄", f.資料顯示.Rows(0).Cells("格式名稱").Value)
-                                                    Assert.Equal({"1:40,20:", "1:396,20:"}, Commands(f.指令記錄表, "Line").ToArray())
-                                                    Assert.Contains("1:119,79:(記錄編號)記錄名稱 鈞啟", Commands(f.指令記錄表, "PrintString"))
+                                                    Assert.Equal("紙張的上邊界：", Caption(f.紙張上邊界))
+                                                    Assert.Equal({"1:20,40:", "1:376,40:"}, Commands(f.指令記錄表, "Line").ToArray())
+                                                    Assert.Contains("1:99,99:(記錄編號)記錄名稱 鈞啟", Commands(f.指令記錄表, "PrintString"))
+                                                    Assert.Equal("10", f.指令記錄表.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("內容").Value = "公司名稱").Cells("字型大小").Value)
                                                     Assert.NotNull(f.畫布.Image)
                                                     f.資料新增.PerformClick()
                                                     Assert.Equal(2, f.資料顯示.Rows.Count)
@@ -30,6 +39,8 @@ Public Class LabelTests
                                                     f.關閉退出.PerformClick()
                                                 End Sub)
                    [When](Of 標籤設定_標籤列印位置新增)(Sub(f)
+                                                    Assert.Equal("紙張的上邊界：", Caption(f.紙張上邊界))
+                                                    Assert.Equal("列印記錄編號記錄名稱後方", f.列印記錄編號記錄名稱後方.Text)
                                                     f.存入離開.PerformClick()
                                                     f.紙張格式名稱.Text = "三欄"
                                                     f.橫向列印張數.Text = "3"
@@ -60,6 +71,7 @@ Public Class LabelTests
                                                 End Sub)
                    [When](Of 標籤設定_標籤列印位置修改)(Sub(f)
                                                     Assert.Equal("兩欄", f.紙張格式名稱.Text)
+                                                    Assert.Equal("紙張的上邊界：", Caption(f.紙張上邊界))
                                                     Assert.Equal("12", f.字體大小.Text)
                                                     f.紙張格式名稱.Text = "雙欄"
                                                     f.紙張上邊界.Text = "12.5"
@@ -87,8 +99,9 @@ Public Class LabelTests
                                                 f.關閉退出.PerformClick()
                                             End Sub)
                    [When](Of PrintShow)(Sub(f)
-                                            Assert.Equal({"1:475,79:(C001)王小明 鈞啟", "2:119,79:(C002)陳大華 鈞啟", "2:475,79:(C003)王美麗 鈞啟"}, Commands(f.指令記錄表, "PrintString").Where(Function(c) c.EndsWith("鈞啟")).ToArray())
-                                            Assert.Equal({"1:396,20:", "2:40,20:", "2:396,20:"}, Commands(f.指令記錄表, "Line").ToArray())
+                                            Assert.Equal({"1:455,99:(C001)王小明 鈞啟", "2:99,99:(C002)陳大華 鈞啟", "2:455,99:(C003)王美麗 鈞啟"}, Commands(f.指令記錄表, "PrintString").Where(Function(c) c.EndsWith("鈞啟")).ToArray())
+                                            Assert.Equal({"1:376,40:", "2:20,40:", "2:376,40:"}, Commands(f.指令記錄表, "Line").ToArray())
+                                            Assert.Equal("10", f.指令記錄表.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("內容").Value = "大華公司").Cells("字型大小").Value)
                                             Assert.Equal("共 2 頁 之 第 1 頁", f.頁數顯示.Text)
                                             Assert.Equal("2", f.終止頁數.Text)
                                             f.關閉.PerformClick()
@@ -119,7 +132,7 @@ Public Class LabelTests
                                                 f.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {New Message(), Keys.Enter})
                                             End Sub)
                    [When](Of PrintShow)(Sub(f)
-                                            Assert.Equal({"1:119,79:(C004)張三 鈞啟", "1:475,79:(C002)陳大華 鈞啟", "2:119,79:(C003)王美麗 鈞啟"}, Commands(f.指令記錄表, "PrintString").Where(Function(c) c.EndsWith("鈞啟")).ToArray())
+                                            Assert.Equal({"1:99,99:(C004)張三 鈞啟", "1:455,99:(C002)陳大華 鈞啟", "2:99,99:(C003)王美麗 鈞啟"}, Commands(f.指令記錄表, "PrintString").Where(Function(c) c.EndsWith("鈞啟")).ToArray())
                                             f.關閉.PerformClick()
                                         End Sub)
                    Main.標簽列印.PerformClick()

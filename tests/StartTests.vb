@@ -20,10 +20,11 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub TheStartTurnsAnIntegerLayoutFieldIntoADoubleKeepingItsValues()
-        NewDatabase("ALTER TABLE PAPER_SET DROP COLUMN LEFT_BORDER", "ALTER TABLE PAPER_SET ADD COLUMN LEFT_BORDER INTEGER", "INSERT INTO PAPER_SET (MAKE_NO, LEFT_BORDER) VALUES (1, 7)")
+    Public Sub TheStartUpgradesAnOldDatabaseKeepingItsValues()
+        NewDatabase("ALTER TABLE CUSTOMS DROP COLUMN COMPANY_NAME", "ALTER TABLE PAPER_SET DROP COLUMN LEFT_BORDER", "ALTER TABLE PAPER_SET ADD COLUMN LEFT_BORDER INTEGER", "INSERT INTO PAPER_SET (MAKE_NO, LEFT_BORDER) VALUES (1, 7)")
         Ui.Run(Sub() Start())
         Assert.Equal("DOUBLE", Query("SELECT type FROM pragma_table_info('PAPER_SET') WHERE name = 'LEFT_BORDER'"))
+        Assert.Equal(1L, Query("SELECT COUNT(*) FROM pragma_table_info('CUSTOMS') WHERE name = 'COMPANY_NAME'"))
         Query("INSERT INTO PAPER_SET (MAKE_NO) VALUES (2)")
         Assert.Equal("7.0 0.0", Query("SELECT group_concat(LEFT_BORDER, ' ') FROM (SELECT LEFT_BORDER FROM PAPER_SET ORDER BY MAKE_NO)"))
     End Sub
