@@ -57,14 +57,14 @@ Public Class 視窗管理_客戶資料視窗
                 e.Handled = True
                 ' At the first or last row the selection stays where it is.
                 If 資料顯示.CurrentCell.RowIndex > 0 Then
-                    資料顯示.Rows.Item(資料顯示.CurrentCell.RowIndex - 1).Cells(1).Selected = True
+                    資料顯示.CurrentCell = 資料顯示.Rows.Item(資料顯示.CurrentCell.RowIndex - 1).Cells(1)
                 End If
                 客戶編號.Focus()
             End If
             If e.KeyCode = Keys.Down Then
                 e.Handled = True
                 If 資料顯示.CurrentCell.RowIndex < 資料顯示.RowCount - 1 Then
-                    資料顯示.Rows.Item(資料顯示.CurrentCell.RowIndex + 1).Cells(1).Selected = True
+                    資料顯示.CurrentCell = 資料顯示.Rows.Item(資料顯示.CurrentCell.RowIndex + 1).Cells(1)
                 End If
                 客戶編號.Focus()
             End If
@@ -133,6 +133,7 @@ Public Class 視窗管理_客戶資料視窗
         rs = New OleDb.OleDbCommand(SQL, DataDB)
         r = rs.ExecuteReader()
         分類查詢名稱.Items.Clear()
+        分類查詢代號.Items.Clear()
         分類查詢名稱.Items.Add("全部的分類")
         分類查詢代號.Items.Add("")
 

@@ -23,6 +23,7 @@ Public Class 資料庫_資料庫壓縮作業
         Me.Text = "資料庫正在壓縮中請梢後......"
         Dim BString As String = RepString(Application.StartupPath)
         Dim NewDB As String, OldDB As String
+        Dim 已移開 As Boolean = False
         ' A root startup path such as "C:\" already ends in a backslash.
         If StrRight(BString, 1) = "\" Then
             NewDB = BString & "Bdatabase.ddb"
@@ -34,6 +35,7 @@ Public Class 資料庫_資料庫壓縮作業
         ' The original file is moved aside because CompactDatabase writes to a destination that
         ' must not already exist, so the compacted copy takes the original name.
         Rename(OldDB, NewDB) '將原來database.ddb改成Bdatabase.ddb
+        已移開 = True
         dbe.CompactDatabase(NewDB, OldDB, , , )
         Kill(NewDB)
         If StrRight(BString, 1) = "\" Then
@@ -52,6 +54,15 @@ Public Class 資料庫_資料庫壓縮作業
         Exit Sub
 Err1:
         MsgBox(Err.Description)
+        ' While the original file is still moved aside, it is put back under its name in place of
+        ' any copy the failed compaction left.
+        If 已移開 And IO.File.Exists(NewDB) Then
+            If IO.File.Exists(OldDB) Then Kill(OldDB)
+            Rename(NewDB, OldDB)
+        End If
+        開始壓縮.Enabled = True
+        關閉退出.Enabled = True
+        Me.Text = "資料庫壓縮作業"
         DataDB = New OleDb.OleDbConnection(conn)
         DataDB.Open()
     End Sub

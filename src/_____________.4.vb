@@ -246,6 +246,11 @@ Public Class 標籤設定_標籤列印位置修改
         ' at 12.
         SQL = "UPDATE PAPER_SET SET POSTAL_FONT_SIZE = " & 字體大小.Text & ",NAME_FONT_SIZE = " & 字體大小.Text & ",ADDRESS_FONT_SIZE = " & 字體大小.Text & ",COMPANY_FONT_SIZE = " & 字體大小.Text & " WHERE MAKE_NO = " & Str(CVal(MAKE_NO.Text))
         ds5 = New OleDbCommand(SQL, DataDB) : ds5.ExecuteNonQuery()
+        ' A failed statement is shown and the form stays open, so the values can be corrected.
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
 
         標籤設定_標籤列印位置設定.LoadPaperSet(CVal(MAKE_NO.Text))

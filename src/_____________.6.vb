@@ -501,10 +501,11 @@ Public Class 標籤設定_標籤列印位置設定
         頁數記錄表.Columns.Clear()
         頁數記錄表.Columns.Add("頁數", "頁數")
         頁數記錄表.Columns.Add("起始位置", "起始位置")
-        ' Same selection rule as in Load. The list is filled again on every call.
+        ' Same selection rule as in Load. The list is emptied and filled again on every call.
         DefaltSource = 資料列印.PrinterSettings.PrinterName '記錄預設印表機為哪一部?
         印表機初始化 = False
         PrinterIndex = 0
+        印表機.Items.Clear()
         For I = 0 To System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count - 1
             印表機.Items.Add(System.Drawing.Printing.PrinterSettings.InstalledPrinters.Item(I))
             If RepString(選擇印表機) = "" Then

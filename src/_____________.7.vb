@@ -37,6 +37,7 @@ Public Class 記錄管理_批次修改資料類別
         Dim rsuse As OleDb.OleDbDataReader = sqlcom.ExecuteReader()
 
         分類查詢名稱.Items.Clear()
+        分類查詢代號.Items.Clear()
         分類查詢名稱.Items.Add("全部的分類")
         分類查詢代號.Items.Add("")
 

@@ -129,10 +129,15 @@ Public Class CustomerRecordTests
                    Main.資料顯示.Rows(0).Selected = True
                    Main.資料顯示.Rows(2).Selected = True
                    [When](Of 記錄管理_批次修改資料類別)(Sub(f)
+                                                    Query("INSERT INTO CLASSSET VALUES ('',0,'客戶類別','AA','同事')")
+                                                    f.關閉退出.PerformClick()
+                                                End Sub)
+                   [When](Of 記錄管理_批次修改資料類別)(Sub(f)
                                                     Assert.Equal(2, f.資料顯示.Rows.Count)
-                                                    f.分類查詢名稱.SelectedIndex = 2
+                                                    f.分類查詢名稱.SelectedIndex = 3
                                                     f.資料匯入.PerformClick()
                                                 End Sub)
+                   Main.變更選取記錄的資料類別.PerformClick()
                    Main.變更選取記錄的資料類別.PerformClick()
                    Assert.Equal("C001 C002 C003", CustomerListTests.Ids(Main.資料顯示))
                End Sub)

@@ -27,6 +27,7 @@ Public Class LabelTests
                    [When](Of 標籤設定_標籤列印位置設定)(Sub(f)
                                                     Assert.Equal("兩欄", f.資料顯示.Rows(0).Cells("格式名稱").Value)
                                                     Assert.Equal("紙張的上邊界：", Caption(f.紙張上邊界))
+                                                    Assert.Equal(Drawing.Printing.PrinterSettings.InstalledPrinters.Count, f.印表機.Items.Count)
                                                     Assert.Equal({"1:20,40:", "1:376,40:"}, Commands(f.指令記錄表, "Line").ToArray())
                                                     Assert.Contains("1:99,99:(記錄編號)記錄名稱 鈞啟", Commands(f.指令記錄表, "PrintString"))
                                                     Assert.Equal("10", f.指令記錄表.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("內容").Value = "公司名稱").Cells("字型大小").Value)
@@ -124,7 +125,9 @@ Public Class LabelTests
                                                 f.關閉退出.PerformClick()
                                             End Sub)
                    [When](Of 視窗管理_客戶資料視窗)(Sub(f)
-                                                f.資料顯示.CurrentCell = f.資料顯示.Rows(1).Cells(0)
+                                                For Each Key As Keys In {Keys.Down, Keys.Down, Keys.Up}
+                                                    Raise(f.客戶編號, "OnKeyDown", New KeyEventArgs(Key))
+                                                Next
                                                 f.確定.PerformClick()
                                             End Sub)
                    [When](Of 視窗管理_客戶資料視窗)(Sub(f)
