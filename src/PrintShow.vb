@@ -304,6 +304,9 @@ Public Class PrintShow
 
             End If
         Next
+        g.Dispose()
+        p.Dispose()
+        bmp.Dispose()
         ' HasMorePages stays True until the page after 終止列印頁數 is reached. For a range of 2 to 4,
         ' this handler runs three times, for pages 2, 3 and 4.
         Me.目前列印頁數 = Me.目前列印頁數 + 1
@@ -449,9 +452,9 @@ Public Class PrintShow
         RowIndex = Me.頁數記錄表.Rows.Count - 1
         Me.頁數記錄表.Rows(RowIndex).Cells("頁數").Value = Format(PageCount, "##0")
         ' This stores the index of the last row queued before the page began, not the page's first
-        ' row. Scanning from it reads one row of the previous page, which the page-number test
-        ' then skips.
-        Me.頁數記錄表.Rows(RowIndex).Cells("起始位置").Value = Me.指令記錄表.Rows.Count - 1
+        ' row, or 0 when nothing is queued yet. Scanning from it reads one row of the previous
+        ' page, which the page-number test then skips.
+        Me.頁數記錄表.Rows(RowIndex).Cells("起始位置").Value = Math.Max(Me.指令記錄表.Rows.Count - 1, 0)
     End Sub
 
     '顯示預覽列印 
@@ -557,7 +560,10 @@ Public Class PrintShow
             End If
         Next
         ' Each call replaces the canvas image with a new bitmap the size of the paper, swapped for
-        ' landscape.
+        ' landscape; the previous one is released.
+        g.Dispose()
+        p.Dispose()
+        If Me.畫布.Image IsNot Nothing Then Me.畫布.Image.Dispose()
         Me.畫布.Image = bmp
         Me.畫布.Refresh()
     End Sub

@@ -66,7 +66,7 @@ Public Class 基本資料_客戶類別設定
         ' matches.
         dv.Sort = "CLASS_ID"
         FindCurrentRow = dv.Find(RepString(CLASS_ID))
-        If FindCurrentRow > 0 Then
+        If FindCurrentRow >= 0 Then
             資料顯示.Rows(FindCurrentRow).Cells(0).Selected = True
             資料顯示.FirstDisplayedScrollingRowIndex = FindCurrentRow
         End If
@@ -125,8 +125,8 @@ Public Class 基本資料_客戶類別設定
             ' the same as the table without a reload.
             If Com.ExecuteNonQuery = 1 Then
                 dv.Delete(資料顯示.CurrentCell.RowIndex)
-                Com.Dispose()
             End If
+            Com.Dispose()
         End If
         If 資料顯示.Rows.Count > 0 Then
             資料顯示.Rows(資料顯示.CurrentCell.RowIndex).Selected = True

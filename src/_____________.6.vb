@@ -164,7 +164,7 @@ Public Class 標籤設定_標籤列印位置設定
 
         Me.背景.Width = Me.畫布.Width
         ' 背景 sits 7 pixels right of and below the canvas and matches its size.
-        Me.背景.Top = Me.畫布.Top + 7 + Me.上背景框.Height
+        Me.背景.Top = Me.畫布.Top + 7
         Me.背景.Left = Me.畫布.Left + 7
         Me.背景.Height = Me.畫布.Height
         Me.小方塊.Top = Me.垂直捲動軸.Top + Me.垂直捲動軸.Height
@@ -464,6 +464,9 @@ Public Class 標籤設定_標籤列印位置設定
 
             End If
         Next
+        g.Dispose()
+        pe.Dispose()
+        If 畫布.Image IsNot Nothing Then 畫布.Image.Dispose()
         畫布.Image = ima
         畫布.Refresh()
     End Sub

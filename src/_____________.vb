@@ -80,7 +80,7 @@ Public Class 基本資料_客戶基本資料修改視窗
             End If
 
             If RepString(客戶名稱.Text) <> RepString(客戶名稱記錄.Text) Then
-                SQL = "SELECT * FROM CUSTOMS WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " AND CV_NAME = '" & RepString(客戶名稱.Text) & "'"
+                SQL = "SELECT * FROM CUSTOMS WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " AND CV_NAME = '" & RepString(Utf8ToBig5(客戶名稱.Text)) & "'"
                 MycdataDB = New OleDb.OleDbCommand(SQL, DataDB)
                 MydataRD = MycdataDB.ExecuteReader
                 If MydataRD.Read Then

@@ -72,7 +72,7 @@ Public Class 基本資料_客戶基本資料新增視窗
         SQL = "SELECT * FROM CUSTOMS WHERE " & _
                 "USER_ID = '" & RepString(使用者代號) & "' AND " & _
                 "ACCOUNT_ID = " & Str(帳本編號) & " AND " & _
-                "CV_NAME = '" & RepString(客戶名稱.Text) & "'"
+                "CV_NAME = '" & RepString(Utf8ToBig5(客戶名稱.Text)) & "'"
         DataCmd = New OleDbCommand(SQL, DataDB)
         DataReader = DataCmd.ExecuteReader
 
@@ -123,7 +123,7 @@ Public Class 基本資料_客戶基本資料新增視窗
         SQL = "SELECT * FROM CUSTOMS WHERE " & _
                 "USER_ID = '" & RepString(使用者代號) & "' AND " & _
                 "ACCOUNT_ID = " & Str(帳本編號) & " AND " & _
-                "CV_NAME = '" & RepString(客戶名稱.Text) & "'"
+                "CV_NAME = '" & RepString(Utf8ToBig5(客戶名稱.Text)) & "'"
         DataCmd = New OleDbCommand(SQL, DataDB)
         DataReader = DataCmd.ExecuteReader
 

@@ -42,4 +42,19 @@ Public Class PrintShowTests
         Assert.Matches("Pages:\s+1\s", Info.StandardOutput.ReadToEnd())
     End Sub
 
+    <Fact>
+    Public Sub APageStartedBeforeAnyCommandIsQueuedPrints()
+        Ui.Run(Sub()
+                   Dim f As PrintShow = Global.郵寄小幫手_郵寄標簽列印系統.My.MyProject.Forms.PrintShow
+                   f.InitPage()
+                   f.NewPageP()
+                   f.PrintP(10, 10, "第二頁")
+                   f.目前列印頁數 = 2
+                   f.終止列印頁數 = 2
+                   Using Page As New Drawing.Bitmap(100, 100), Canvas As Drawing.Graphics = Drawing.Graphics.FromImage(Page)
+                       Raise(f.資料列印, "OnPrintPage", New Drawing.Printing.PrintPageEventArgs(Canvas, New Drawing.Rectangle(0, 0, 100, 100), New Drawing.Rectangle(0, 0, 100, 100), f.資料列印.DefaultPageSettings))
+                   End Using
+               End Sub)
+    End Sub
+
 End Class
