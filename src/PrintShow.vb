@@ -179,9 +179,6 @@ Public Class PrintShow
         '設定目前這頁的指令起點
         Dim 起點 As Integer
         '----------------------------------
-        Dim bmp As System.Drawing.Bitmap
-        Dim g As System.Drawing.Graphics
-        Dim p As System.Drawing.Pen
         Dim PointX As Integer
         Dim PointY As Integer
         Dim 長度X As Integer
@@ -193,30 +190,16 @@ Public Class PrintShow
         Dim 參數1 As String
         Dim 參數2 As String
 
-        Dim PrintPageWidth As Integer
-        Dim PrintPageHeight As Integer
-        ''方向修正
-        If RepString(Me.PaperType.Text) = "2" Then
-            PrintPageWidth = Me.資料列印.DefaultPageSettings.PaperSize.Height
-            PrintPageHeight = Me.資料列印.DefaultPageSettings.PaperSize.Width
-        Else
-            PrintPageWidth = Me.資料列印.DefaultPageSettings.PaperSize.Width
-            PrintPageHeight = Me.資料列印.DefaultPageSettings.PaperSize.Height
-        End If
-
-        bmp = New System.Drawing.Bitmap(PrintPageWidth, PrintPageHeight)
-        g = System.Drawing.Graphics.FromImage(bmp)
-        p = New System.Drawing.Pen(System.Drawing.Color.Black, 1)
-        Dim 第一筆 As Integer
+        Dim 指令列印頁 As Integer
         Dim 顏色 As String
         Dim 指定指令 = 0
         ' Page 1 has no row in 頁數記錄表, because PageCount starts at 1 without calling NewPageP. Page
         ' 1 therefore keeps 起點 = 0, and only later pages are looked up.
         If Me.目前列印頁數 > 1 Then
             For 指定指令 = 0 To Me.頁數記錄表.Rows.Count - 1
-                第一筆 = CInt(Me.頁數記錄表.Rows(指定指令).Cells("頁數").Value)
-                If 第一筆 = Me.目前列印頁數 Then
-                    起點 = CInt(Me.頁數記錄表.Rows(指定指令).Cells("起始位置").Value)
+                指令列印頁 = Me.頁數記錄表.Rows(指定指令).Cells("頁數").Value
+                If 指令列印頁 = Me.目前列印頁數 Then
+                    起點 = Me.頁數記錄表.Rows(指定指令).Cells("起始位置").Value
                     Exit For
                 End If
             Next
@@ -226,12 +209,12 @@ Public Class PrintShow
         ' page number. This relies on commands being appended in page order, which holds because
         ' each row takes the PageCount current when it was queued.
         For 指定指令 = 起點 To Me.指令記錄表.Rows.Count - 1
-            第一筆 = RepString(Me.指令記錄表.Rows(指定指令).Cells("頁數").Value)
-            If 第一筆 > Me.目前列印頁數 Then
+            指令列印頁 = RepString(Me.指令記錄表.Rows(指定指令).Cells("頁數").Value)
+            If 指令列印頁 > Me.目前列印頁數 Then
                 Exit For
             End If
             '一次處理一頁面!!!!!!!!!!!!!!!!!!!目前篩選頁數 
-            If 第一筆 = Me.目前列印頁數 Then
+            If 指令列印頁 = Me.目前列印頁數 Then
                 指令名稱 = RepString(Me.指令記錄表.Rows(指定指令).Cells("指令名稱").Value)
                 字型名稱 = RepString(Me.指令記錄表.Rows(指定指令).Cells("字型名稱").Value)
                 字型大小 = Val(Me.指令記錄表.Rows(指定指令).Cells("字型大小").Value)
@@ -304,9 +287,6 @@ Public Class PrintShow
 
             End If
         Next
-        g.Dispose()
-        p.Dispose()
-        bmp.Dispose()
         ' HasMorePages stays True until the page after 終止列印頁數 is reached. For a range of 2 to 4,
         ' this handler runs three times, for pages 2, 3 and 4.
         Me.目前列印頁數 = Me.目前列印頁數 + 1
@@ -464,7 +444,6 @@ Public Class PrintShow
     Public Sub RefDocument(ByVal ShowPage As Integer)
         Dim bmp As System.Drawing.Bitmap
         Dim g As System.Drawing.Graphics
-        Dim p As System.Drawing.Pen
         Dim PointX As Integer
         Dim PointY As Integer
         Dim 長度X As Integer
@@ -488,15 +467,14 @@ Public Class PrintShow
 
         bmp = New System.Drawing.Bitmap(PrintPageWidth, PrintPageHeight)
         g = System.Drawing.Graphics.FromImage(bmp)
-        p = New System.Drawing.Pen(System.Drawing.Color.Black, 1)
-        Dim 第一筆 As Integer
+        Dim 指令列印頁 As Integer
         Dim 起點 As Integer = 0
         Dim 顏色 As String
         If ShowPage > 1 Then
             For 指定指令 = 0 To Me.頁數記錄表.Rows.Count - 1
-                第一筆 = CInt(Me.頁數記錄表.Rows(指定指令).Cells("頁數").Value)
-                If 第一筆 = ShowPage Then
-                    起點 = CInt(Me.頁數記錄表.Rows(指定指令).Cells("起始位置").Value)
+                指令列印頁 = Me.頁數記錄表.Rows(指定指令).Cells("頁數").Value
+                If 指令列印頁 = ShowPage Then
+                    起點 = Me.頁數記錄表.Rows(指定指令).Cells("起始位置").Value
                     Exit For
                 End If
             Next
@@ -504,8 +482,8 @@ Public Class PrintShow
 
         ' Every row is scanned, and only rows whose page equals ShowPage are drawn.
         For 指定指令 = 0 To Me.指令記錄表.Rows.Count - 1
-            第一筆 = RepString(Me.指令記錄表.Rows(指定指令).Cells("頁數").Value)
-            If 第一筆 = ShowPage Then
+            指令列印頁 = RepString(Me.指令記錄表.Rows(指定指令).Cells("頁數").Value)
+            If 指令列印頁 = ShowPage Then
                 指令名稱 = RepString(Me.指令記錄表.Rows(指定指令).Cells("指令名稱").Value)
                 字型名稱 = RepString(Me.指令記錄表.Rows(指定指令).Cells("字型名稱").Value)
                 字型大小 = Val(Me.指令記錄表.Rows(指定指令).Cells("字型大小").Value)
@@ -562,7 +540,6 @@ Public Class PrintShow
         ' Each call replaces the canvas image with a new bitmap the size of the paper, swapped for
         ' landscape; the previous one is released.
         g.Dispose()
-        p.Dispose()
         If Me.畫布.Image IsNot Nothing Then Me.畫布.Image.Dispose()
         Me.畫布.Image = bmp
         Me.畫布.Refresh()

@@ -46,10 +46,10 @@ Public Class 主畫面_郵寄小幫手
     Private Sub 主畫面_郵寄小幫手_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
 
-        Dim Print_DBe1 As dao.DBEngine, DataDBCopyFile As String, CopyFolder As String, FileDirectory As DirectoryInfo
+        Dim DBEngine As dao.DBEngine, DataDBCopyFile As String, CopyFolder As String, FileDirectory As DirectoryInfo
         Dim FilesList As System.IO.FileInfo()
         Dim SourceList As System.IO.FileInfo, ForDBCount As Integer
-        Print_DBe1 = New DBEngineClass
+        DBEngine = New DBEngineClass
 
         CopyFolder = Trim(Application.StartupPath)
         If StrRight(CopyFolder, 1) <> "\" Then CopyFolder = CopyFolder & "\"
@@ -95,10 +95,10 @@ Public Class 主畫面_郵寄小幫手
             ' Today's copy is removed first because DAO CompactDatabase fails if the destination
             ' file already exists. So a second run on the same day replaces that day's backup.
             Kill(DataDBCopyFile)
-            Print_DBe1.CompactDatabase(CopyFolder & "database.ddb", DataDBCopyFile)
+            DBEngine.CompactDatabase(CopyFolder & "database.ddb", DataDBCopyFile)
         Else
             Kill(DataDBCopyFile)
-            Print_DBe1.CompactDatabase(CopyFolder & "database.ddb", DataDBCopyFile)
+            DBEngine.CompactDatabase(CopyFolder & "database.ddb", DataDBCopyFile)
         End If
 
         ' The connection is opened only after compacting, so the compaction reads database.ddb

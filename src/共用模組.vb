@@ -817,23 +817,20 @@ Module 共用模組
             End If
         Next
         Utf8ToBig5 = Utf8Code
-        Exit Function
     End Function
 
     ''' <summary>
-    ''' Converts one column of an Access table to Double through DAO. Type 7 is the same value as
-    ''' dbDouble. It adds a TEMP column, copies the data, deletes the original and renames TEMP. The
-    ''' table must not already have a field named TEMP. If the column is already Double, the file is
-    ''' opened and closed with no change.
+    ''' Converts one column of an Access table to Double (dbDouble) through DAO. It adds a TEMP
+    ''' column, copies the data, deletes the original and renames TEMP. The table must not already
+    ''' have a field named TEMP. If the column is already Double, the file is opened and closed with
+    ''' no change.
     ''' </summary>
     Public Sub ChangeFieldType(ByVal DBPath As String, ByVal TableName As String, ByVal FieldName As String)
-        ' This local DataDB hides the module's OleDbConnection of the same name, so the module
-        ' connection is not used here.
-        Dim DataDB As New Dao.DBEngine
-        Dim MyDB As Dao.Database = DataDB.OpenDatabase(DBPath)
+        Dim DBEngine As New Dao.DBEngine
+        Dim MyDB As Dao.Database = DBEngine.OpenDatabase(DBPath)
         Dim TB As Dao.TableDef = MyDB.TableDefs(TableName)
-        If TB.Fields(FieldName).Type <> 7 Then
-            TB.Fields.Append(TB.CreateField("TEMP", 7))
+        If TB.Fields(FieldName).Type <> dbDouble Then
+            TB.Fields.Append(TB.CreateField("TEMP", dbDouble))
             ' Rows added later get 0 in the converted column.
             TB.Fields("TEMP").DefaultValue = 0
             ' The copy must run before the original column is deleted. With no WHERE every row is

@@ -19,8 +19,7 @@ Public Class 基本資料_客戶基本資料修改視窗
 
     End Sub
     Sub SaveCustomData()
-        Dim MycDataDB As OleDb.OleDbCommand
-        Dim strcBirthday As String = ""
+        Dim DataCmd As OleDb.OleDbCommand
 
         SQL = "UPDATE CUSTOMS SET "
         SQL = SQL & "CV_ID = '" & RepString(客戶編號.Text) & "',"
@@ -35,9 +34,9 @@ Public Class 基本資料_客戶基本資料修改視窗
 
         SQL = SQL & " WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " AND CV_ID = '" & RepString(客戶編號記錄.Text) & "'"
 
-        MycDataDB = New OleDb.OleDbCommand(SQL, DataDB)
+        DataCmd = New OleDb.OleDbCommand(SQL, DataDB)
 
-        MycDataDB.ExecuteNonQuery()
+        DataCmd.ExecuteNonQuery()
 
         主畫面_郵寄小幫手.LoadCustomsList(RepString(客戶編號.Text))
 
@@ -45,11 +44,10 @@ Public Class 基本資料_客戶基本資料修改視窗
 
     Private Sub 存入離開_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 存入離開.Click
 
-        Dim mybuttom As New MsgBoxStyle
-        mybuttom = MsgBoxStyle.YesNo
+        Dim 回應 As MsgBoxStyle = MsgBoxStyle.YesNo
 
-        Dim MycdataDB As OleDb.OleDbCommand
-        Dim MydataRD As OleDb.OleDbDataReader
+        Dim DataCmd As OleDb.OleDbCommand
+        Dim DataReader As OleDb.OleDbDataReader
 
         If RepString(客戶編號.Text) = "" Then
             MsgBox("客戶編號不可為空白!", MsgBoxStyle.Information)
@@ -64,35 +62,35 @@ Public Class 基本資料_客戶基本資料修改視窗
 
             If RepString(客戶編號記錄.Text) <> RepString(客戶編號.Text) Then
                 SQL = "SELECT * FROM CUSTOMS WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " AND CV_ID = '" & RepString(客戶編號.Text) & "'"
-                MycdataDB = New OleDb.OleDbCommand(SQL, DataDB)
-                MydataRD = MycdataDB.ExecuteReader
-                If MydataRD.Read Then
+                DataCmd = New OleDb.OleDbCommand(SQL, DataDB)
+                DataReader = DataCmd.ExecuteReader
+                If DataReader.Read Then
                     MsgBox("此客戶編號已有使用記錄，請重新輸入!", MsgBoxStyle.Information)
                     客戶編號.Focus()
                     客戶編號.SelectAll()
-                    MydataRD.Close()
+                    DataReader.Close()
                     Exit Sub
                 End If
 
-                MydataRD.Close()
+                DataReader.Close()
 
 
             End If
 
             If RepString(客戶名稱.Text) <> RepString(客戶名稱記錄.Text) Then
                 SQL = "SELECT * FROM CUSTOMS WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " AND CV_NAME = '" & RepString(Utf8ToBig5(客戶名稱.Text)) & "'"
-                MycdataDB = New OleDb.OleDbCommand(SQL, DataDB)
-                MydataRD = MycdataDB.ExecuteReader
-                If MydataRD.Read Then
-                    mybuttom = MsgBox("在資料庫內發現相同的客戶名稱，您是否要在建立新的客戶名稱相同的客戶?", MsgBoxStyle.YesNo)
-                    MydataRD.Close()
-                    If mybuttom = (MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo) Then
+                DataCmd = New OleDb.OleDbCommand(SQL, DataDB)
+                DataReader = DataCmd.ExecuteReader
+                If DataReader.Read Then
+                    回應 = MsgBox("在資料庫內發現相同的客戶名稱，您是否要在建立新的客戶名稱相同的客戶?", MsgBoxStyle.YesNo)
+                    DataReader.Close()
+                    If 回應 = vbNo Then
                         '不做任何事情直接離開
                         Exit Sub
                     End If
 
                 End If
-                MydataRD.Close()
+                DataReader.Close()
 
             End If
 

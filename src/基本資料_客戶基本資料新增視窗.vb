@@ -25,7 +25,7 @@ Public Class 基本資料_客戶基本資料新增視窗
     Private Sub 基本資料_客戶基本資料新增視窗_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 
         'Asc() 函數用來返回字符串“首字符”的ASCII值
-        If Asc(e.KeyChar) = 13 Then My.Computer.Keyboard.SendKeys("{TAB}")
+        If Asc(e.KeyChar) = Keys.Enter Then My.Computer.Keyboard.SendKeys("{TAB}")
     End Sub
 
     Private Sub 關閉退出_Click(sender As System.Object, e As System.EventArgs) Handles 關閉退出.Click

@@ -14,7 +14,7 @@ Public Class 基本資料_客戶類別修改視窗
         Me.類別代號.Focus()
     End Sub
 
-    Private Sub 基本資料_客戶類別新增視窗_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub 基本資料_客戶類別修改視窗_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves to the next field; the form sees keys first because KeyPreview is on.
         If Asc(e.KeyChar) = Keys.Enter Then
             My.Computer.Keyboard.SendKeys("{TAB}")

@@ -83,7 +83,7 @@ Public Class 基本資料_客戶類別設定
             MsgBox("沒有任何客戶類別資料可供修改!", MsgBoxStyle.Information, Nothing)
             Exit Sub
         End If
-        Dim dd As String = RepString(資料顯示.Rows(資料顯示.CurrentCell.RowIndex).Cells(0).Value)
+        Dim class_id As String = RepString(資料顯示.Rows(資料顯示.CurrentCell.RowIndex).Cells(0).Value)
         Dim SS As String
         Dim Com As OleDb.OleDbCommand
         Dim Dreader As OleDb.OleDbDataReader
@@ -91,7 +91,7 @@ Public Class 基本資料_客戶類別設定
         Com = New OleDb.OleDbCommand(SS, DataDB)
         Com.Parameters.AddWithValue("?", RepString(使用者代號))
         Com.Parameters.AddWithValue("?", 帳本編號)
-        Com.Parameters.AddWithValue("?", RepString(dd))
+        Com.Parameters.AddWithValue("?", RepString(class_id))
         Dreader = Com.ExecuteReader
         If Dreader.Read = True Then
             基本資料_客戶類別修改視窗.類別代號.Text = RepString(Dreader("CLASS_ID"))
@@ -107,15 +107,15 @@ Public Class 基本資料_客戶類別設定
     End Sub
 
     Private Sub 資料刪除_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 資料刪除.Click
-        Dim ICON As MsgBoxStyle = MsgBoxStyle.YesNo
+        Dim Result As MsgBoxStyle = MsgBoxStyle.YesNo
         If 資料顯示.Rows.Count = 0 Then
             MsgBox("沒有任何客戶類別資料可供刪除!", MsgBoxStyle.Information, Nothing)
             Exit Sub
         End If
         Dim class_id As String = RepString(資料顯示.Rows(資料顯示.CurrentCell.RowIndex).Cells(0).Value)
         Dim class_name As String = RepString(資料顯示.Rows(資料顯示.CurrentCell.RowIndex).Cells(1).Value)
-        ICON = MsgBox("您確定要將客戶類別代號：" & class_id & " 此筆資料刪除嗎?", MsgBoxStyle.YesNo)
-        If ICON = MsgBoxResult.Yes Then
+        Result = MsgBox("您確定要將客戶類別代號：" & class_id & " 此筆資料刪除嗎?", MsgBoxStyle.YesNo)
+        If Result = MsgBoxResult.Yes Then
             SQL = "DELETE FROM CLASSSET WHERE USER_ID = ? AND ACCOUNT_ID = ? AND CLASS_ID = ? AND CLASS_NAME = '客戶類別'"
             Dim Com As New OleDb.OleDbCommand(SQL, DataDB)
             Com.Parameters.AddWithValue("?", RepString(使用者代號))

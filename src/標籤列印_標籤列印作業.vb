@@ -35,7 +35,7 @@ Public Class 標籤列印_標籤列印作業
 
     Private Sub 標籤列印_標籤列印作業_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' 功能：輸入完成按下 Enter 鍵至下一輸入欄
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             ' KeyPreview is set on the form, so Enter in any field arrives here first and is
             ' turned into a Tab that moves to the next field.
             My.Computer.Keyboard.SendKeys("{TAB}")
@@ -47,7 +47,7 @@ Public Class 標籤列印_標籤列印作業
 
         Dim CurrentPrinter As String
         Dim PrinterCommand As OleDbCommand
-        Dim DataSet As OleDbDataReader
+        Dim DataReader As OleDbDataReader
 
         CurrentPrinter = 資料列印.PrinterSettings.PrinterName
         印表機初始化 = False
@@ -85,17 +85,17 @@ Public Class 標籤列印_標籤列印作業
         ' 載入標籤格式設定
         SQL = "SELECT * FROM PAPER_SET ORDER BY MAKE_NO"
         PrinterCommand = New OleDbCommand(SQL, DataDB)
-        DataSet = PrinterCommand.ExecuteReader
+        DataReader = PrinterCommand.ExecuteReader
 
         ' Names and layout numbers are added in the same loop so both lists share indexes;
         ' 標籤名稱_SelectedIndexChanged copies the index from one to the other and relies on this.
-        Do While DataSet.Read()
-            標籤名稱.Items.Add(Trim(DataSet("PAPER_NAME")))
-            標籤代號.Items.Add(Format(DataSet("MAKE_NO"), "##0"))
+        Do While DataReader.Read()
+            標籤名稱.Items.Add(Trim(DataReader("PAPER_NAME")))
+            標籤代號.Items.Add(Format(DataReader("MAKE_NO"), "##0"))
         Loop
 
         ' 關閉讀取標籤格式設定
-        DataSet.Close()
+        DataReader.Close()
 
         ' Selecting index 0 raises SelectedIndexChanged, which loads the first layout and fills
         ' 開始張數. With no layouts the form closes before the grid columns are created.
@@ -350,42 +350,42 @@ Public Class 標籤列印_標籤列印作業
         ' 載入標籤格式設定
         SQL = "SELECT * FROM PAPER_SET WHERE MAKE_NO = " + Str(標籤號)
         Dim DataCommand As New OleDbCommand(SQL, DataDB)
-        Dim DataSet As OleDbDataReader
-        DataSet = DataCommand.ExecuteReader
+        Dim DataReader As OleDbDataReader
+        DataReader = DataCommand.ExecuteReader
 
-        If DataSet.Read() = True Then
+        If DataReader.Read() = True Then
             ' 顯示選擇標籤的設定
-            紙張上邊界.Text = DataSet("TOP_BORDER")    ' 紙張上邊界
-            紙張左邊界.Text = DataSet("LEFT_BORDER")     ' 紙張左邊界
-            橫向列印張數.Text = DataSet("CRABWISE_COUNT")     ' 橫向列印張數
-            縱向列印張數.Text = DataSet("VERTICAL_COUNT")     ' 縱向列印張數
-            紙張橫向間距.Text = DataSet("CRABWISE_RANGE")   ' 紙張橫向間距
-            紙張縱向間距.Text = DataSet("VERTICAL_RANGE")   ' 紙張縱向間距
-            郵遞區號X位置.Text = DataSet("POSTAL_NUMBER_X")   ' 郵遞區號X位置
-            郵遞區號Y位置.Text = DataSet("POSTAL_NUMBER_Y")   ' 郵遞區號Y位置
-            記錄名稱X位置.Text = DataSet("DATA_NAME_X")     ' 記錄名稱X位置
-            記錄名稱Y位置.Text = DataSet("DATA_NAME_Y")     ' 記錄名稱Y位置
-            公司名稱X位置.Text = DataSet("COMPANY_NUMBER_X")   ' 公司名稱X位置
-            公司名稱Y位置.Text = DataSet("COMPANY_NUMBER_Y")   ' 公司名稱Y位置
+            紙張上邊界.Text = DataReader("TOP_BORDER")    ' 紙張上邊界
+            紙張左邊界.Text = DataReader("LEFT_BORDER")     ' 紙張左邊界
+            橫向列印張數.Text = DataReader("CRABWISE_COUNT")     ' 橫向列印張數
+            縱向列印張數.Text = DataReader("VERTICAL_COUNT")     ' 縱向列印張數
+            紙張橫向間距.Text = DataReader("CRABWISE_RANGE")   ' 紙張橫向間距
+            紙張縱向間距.Text = DataReader("VERTICAL_RANGE")   ' 紙張縱向間距
+            郵遞區號X位置.Text = DataReader("POSTAL_NUMBER_X")   ' 郵遞區號X位置
+            郵遞區號Y位置.Text = DataReader("POSTAL_NUMBER_Y")   ' 郵遞區號Y位置
+            記錄名稱X位置.Text = DataReader("DATA_NAME_X")     ' 記錄名稱X位置
+            記錄名稱Y位置.Text = DataReader("DATA_NAME_Y")     ' 記錄名稱Y位置
+            公司名稱X位置.Text = DataReader("COMPANY_NUMBER_X")   ' 公司名稱X位置
+            公司名稱Y位置.Text = DataReader("COMPANY_NUMBER_Y")   ' 公司名稱Y位置
 
-            聯絡地址X位置.Text = DataSet("DATA_ADDRESS_X")  ' 聯絡地址X位置
-            聯絡地址Y位置.Text = DataSet("DATA_ADDRESS_Y")  ' 聯絡地址Y位置
+            聯絡地址X位置.Text = DataReader("DATA_ADDRESS_X")  ' 聯絡地址X位置
+            聯絡地址Y位置.Text = DataReader("DATA_ADDRESS_Y")  ' 聯絡地址Y位置
 
-            列印記錄編號記錄名稱前方.CheckState = CVal(DataSet("PRINT_ADDRESS_B"))    ' 列印記錄編號記錄名稱前方
-            列印記錄編號記錄名稱後方.CheckState = CVal(DataSet("PRINT_ADDRESS_A"))    ' 列印記錄編號記錄名稱後方
-            列印郵遞區號.CheckState = CVal(DataSet("PRINT_POSTAL"))     ' 列印郵遞區號
-            列印記錄名稱.CheckState = CVal(DataSet("PRINT_DATA_NAME"))       ' 列印記錄名稱
-            列印聯絡地址.CheckState = CVal(DataSet("PRINT_ADDRESS"))      ' 列印聯絡地址
+            列印記錄編號記錄名稱前方.CheckState = CVal(DataReader("PRINT_ADDRESS_B"))    ' 列印記錄編號記錄名稱前方
+            列印記錄編號記錄名稱後方.CheckState = CVal(DataReader("PRINT_ADDRESS_A"))    ' 列印記錄編號記錄名稱後方
+            列印郵遞區號.CheckState = CVal(DataReader("PRINT_POSTAL"))     ' 列印郵遞區號
+            列印記錄名稱.CheckState = CVal(DataReader("PRINT_DATA_NAME"))       ' 列印記錄名稱
+            列印聯絡地址.CheckState = CVal(DataReader("PRINT_ADDRESS"))      ' 列印聯絡地址
 
-            郵遞區號文字大小.Text = CVal(DataSet("POSTAL_FONT_SIZE"))
-            記錄名稱文字大小.Text = CVal(DataSet("NAME_FONT_SIZE"))
-            聯絡地址文字大小.Text = CVal(DataSet("ADDRESS_FONT_SIZE"))
-            公司名稱文字大小.Text = CVal(DataSet("COMPANY_FONT_SIZE"))
+            郵遞區號文字大小.Text = CVal(DataReader("POSTAL_FONT_SIZE"))
+            記錄名稱文字大小.Text = CVal(DataReader("NAME_FONT_SIZE"))
+            聯絡地址文字大小.Text = CVal(DataReader("ADDRESS_FONT_SIZE"))
+            公司名稱文字大小.Text = CVal(DataReader("COMPANY_FONT_SIZE"))
 
-            DataSet.Close()
+            DataReader.Close()
 
         Else
-            DataSet.Close()
+            DataReader.Close()
 
         End If
 
@@ -498,7 +498,7 @@ Public Class 標籤列印_標籤列印作業
 
         ' 設定資料顯示
         Dim Data As OleDbCommand
-        Dim DataSet As OleDbDataReader
+        Dim DataReader As OleDbDataReader
 
         If 依郵遞區後排序.Checked Then
             SQL = "SELECT CV_CLASS_NOTE,CV_ID,CV_NAME,COMPANY_NAME,CV_ADDRESS_ZIP,CV_ADDRESS,CV_NOTE FROM CUSTOMS WHERE USER_ID = ? AND ACCOUNT_ID = ? AND CV_ID BETWEEN ? AND ? ORDER BY CV_ADDRESS_ZIP"
@@ -513,26 +513,26 @@ Public Class 標籤列印_標籤列印作業
         Data.Parameters.AddWithValue("@ACCOUNT_ID", 帳本編號)
         Data.Parameters.AddWithValue("@CV_ID_FROM", 記錄編號起.Text)
         Data.Parameters.AddWithValue("@CV_ID_TO", 記錄編號止.Text)
-        DataSet = Data.ExecuteReader
+        DataReader = Data.ExecuteReader
         '-------------------------------------------------------------------------------
 
-        Do While DataSet.Read()
+        Do While DataReader.Read()
             資料顯示.Rows.Add()
             ' These column names are created in Load, and the printing loop reads the cells back
             ' by the same names, so they must match.
             RowIndex = 資料顯示.Rows.Count - 1
 
-            資料顯示.Rows(RowIndex).Cells("記錄編號").Value = Trim(DataSet("CV_ID"))
-            資料顯示.Rows(RowIndex).Cells("記錄名稱").Value = Trim(Big5ToUtf8(DataSet("CV_NAME")))
-            資料顯示.Rows(RowIndex).Cells("公司名稱").Value = Trim(DataSet("COMPANY_NAME"))
-            資料顯示.Rows(RowIndex).Cells("郵遞區號").Value = Trim(DataSet("CV_ADDRESS_ZIP"))
-            資料顯示.Rows(RowIndex).Cells("聯絡地址").Value = Trim(DataSet("CV_ADDRESS"))
-            資料顯示.Rows(RowIndex).Cells("備註說明").Value = Trim(DataSet("CV_NOTE"))
+            資料顯示.Rows(RowIndex).Cells("記錄編號").Value = Trim(DataReader("CV_ID"))
+            資料顯示.Rows(RowIndex).Cells("記錄名稱").Value = Trim(Big5ToUtf8(DataReader("CV_NAME")))
+            資料顯示.Rows(RowIndex).Cells("公司名稱").Value = Trim(DataReader("COMPANY_NAME"))
+            資料顯示.Rows(RowIndex).Cells("郵遞區號").Value = Trim(DataReader("CV_ADDRESS_ZIP"))
+            資料顯示.Rows(RowIndex).Cells("聯絡地址").Value = Trim(DataReader("CV_ADDRESS"))
+            資料顯示.Rows(RowIndex).Cells("備註說明").Value = Trim(DataReader("CV_NOTE"))
 
         Loop
 
         ' 關閉設定
-        DataSet.Close()
+        DataReader.Close()
 
 
         '-------------------------------------------------------------------------------

@@ -184,7 +184,7 @@ Public Class 標籤設定_標籤列印位置修改
     Private Sub 標籤設定_標籤列印位置修改_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' This works only because KeyPreview is True, so the form sees Enter before the focused
         ' control does. Enter then moves to the next field the same way Tab does.
-        If Asc(e.KeyChar) = 13 Then My.Computer.Keyboard.SendKeys("{TAB}")
+        If Asc(e.KeyChar) = Keys.Enter Then My.Computer.Keyboard.SendKeys("{TAB}")
     End Sub
 
     Private Sub 標籤設定_標籤列印位置修改_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -239,13 +239,13 @@ Public Class 標籤設定_標籤列印位置修改
 
         ' OleDb parameters are matched by position, not by name. This one value fills the single
         ' "?" in PAPER_NAME, so any new "?" needs a parameter added in the same order.
-        Dim ds5 As New OleDbCommand(SQL, DataDB) : ds5.Parameters.AddWithValue("@PAPER_NAME", 紙張格式名稱.Text) : ds5.ExecuteNonQuery()
+        Dim Cmd As New OleDbCommand(SQL, DataDB) : Cmd.Parameters.AddWithValue("@PAPER_NAME", 紙張格式名稱.Text) : Cmd.ExecuteNonQuery()
 
         ' Runs after the first UPDATE, so this combo box value replaces the fixed size 12 written
         ' there and sets all four font sizes. Swapping the two statements would leave every size
         ' at 12.
         SQL = "UPDATE PAPER_SET SET POSTAL_FONT_SIZE = " & 字體大小.Text & ",NAME_FONT_SIZE = " & 字體大小.Text & ",ADDRESS_FONT_SIZE = " & 字體大小.Text & ",COMPANY_FONT_SIZE = " & 字體大小.Text & " WHERE MAKE_NO = " & Str(CVal(MAKE_NO.Text))
-        ds5 = New OleDbCommand(SQL, DataDB) : ds5.ExecuteNonQuery()
+        Cmd = New OleDbCommand(SQL, DataDB) : Cmd.ExecuteNonQuery()
         ' A failed statement is shown and the form stays open, so the values can be corrected.
         If Err.Number <> 0 Then
             MsgBox(Err.Description, MsgBoxStyle.Critical)

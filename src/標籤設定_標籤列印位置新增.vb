@@ -203,7 +203,7 @@ Public Class 標籤設定_標籤列印位置新增
     ''' KeyPreview is on, so Enter pressed in any control moves to the next field, as Tab would.
     ''' </summary>
     Private Sub 標籤設定_標籤列印位置新增_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             My.Computer.Keyboard.SendKeys("{TAB}")
         End If
     End Sub

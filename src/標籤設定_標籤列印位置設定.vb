@@ -27,7 +27,7 @@ Public Class 標籤設定_標籤列印位置設定
     ''' KeyPreview is on, so Enter in any control moves focus as Tab would.
     ''' </summary>
     Private Sub 標籤設定_標籤列印位置設定_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             My.Computer.Keyboard.SendKeys("{TAB}")
         End If
     End Sub
@@ -408,7 +408,6 @@ Public Class 標籤設定_標籤列印位置設定
         ' hundredth. An A4 sheet at 827 by 1169 gives a bitmap of that many pixels.
         Dim ima As New Bitmap(PaperWidth, PaperHeight)
         Dim g As Graphics = Graphics.FromImage(ima) '建置背景畫布
-        Dim pe As Pen = New Pen(Color.Black, 1) '創建黑色畫筆
         PageStartIndex = 0
         If ShowPage > 1 Then
             For I = 0 To 頁數記錄表.Rows.Count - 1
@@ -465,7 +464,6 @@ Public Class 標籤設定_標籤列印位置設定
             End If
         Next
         g.Dispose()
-        pe.Dispose()
         If 畫布.Image IsNot Nothing Then 畫布.Image.Dispose()
         畫布.Image = ima
         畫布.Refresh()
@@ -930,7 +928,7 @@ Public Class 標籤設定_標籤列印位置設定
     ''' </summary>
     Private Sub 資料刪除_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 資料刪除.Click
         Dim MAKE_NO As Double
-        Dim Style As MsgBoxStyle = MsgBoxStyle.YesNo
+        Dim Result As MsgBoxStyle = MsgBoxStyle.YesNo
         Dim Qry As OleDbCommand
         Dim PAPER_NAME As String
         If 資料顯示.Rows.Count = 0 Then
@@ -938,8 +936,8 @@ Public Class 標籤設定_標籤列印位置設定
         Else
             MAKE_NO = CVal(資料顯示.Rows(資料顯示.CurrentCell.RowIndex).Cells("序").Value)
             PAPER_NAME = Trim(資料顯示.Rows(資料顯示.CurrentCell.RowIndex).Cells("格式名稱").Value)
-            Style = MsgBox("您是否確定要刪除 " & Trim(PAPER_NAME) & " 此筆標籤格式設定資料?", vbYesNo)
-            If Style = vbYes Then
+            Result = MsgBox("您是否確定要刪除 " & Trim(PAPER_NAME) & " 此筆標籤格式設定資料?", vbYesNo)
+            If Result = vbYes Then
                 SQL = "DELETE FROM PAPER_SET WHERE MAKE_NO = ?"
                 Qry = New OleDbCommand(SQL, DataDB)
                 Qry.Parameters.AddWithValue("@MAKE_NO", MAKE_NO)

@@ -23,18 +23,18 @@ Public Class 視窗管理_客戶資料視窗
 
     '-----------------------------------------------------------------------------------------------------------------
 
-    Private Sub 視窗管理_客戶基本資料_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+    Private Sub 視窗管理_客戶資料視窗_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
         dv.Dispose()
     End Sub
 
     '-----------------------------------------------------------------------------------------------------------------
 
-    Private Sub 視窗管理_客戶基本資料_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+    Private Sub 視窗管理_客戶資料視窗_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
+        If Asc(e.KeyChar) = Keys.Enter Then
             Call ReturnCustoms()
         End If
         ' Escape clears both return values, so the caller receives empty strings.
-        If Asc(e.KeyChar) = 27 Then
+        If Asc(e.KeyChar) = Keys.Escape Then
             客戶編號傳回 = ""
             客戶名稱傳回 = ""
             Me.Close()
@@ -43,7 +43,7 @@ Public Class 視窗管理_客戶資料視窗
 
     '-----------------------------------------------------------------------------------------------------------------
 
-    Private Sub 視窗管理_客戶基本資料_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub 視窗管理_客戶資料視窗_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call LoadCustomsClass()
     End Sub
 
@@ -125,24 +125,24 @@ Public Class 視窗管理_客戶資料視窗
 
     '顯示分類代號
     Public Sub LoadCustomsClass()
-        Dim rs As OleDb.OleDbCommand
-        Dim r As OleDb.OleDbDataReader
+        Dim Cmd As OleDb.OleDbCommand
+        Dim Reader As OleDb.OleDbDataReader
         ' Str puts a leading space before non-negative numbers, so Str(5) gives " 5", which the
         ' numeric comparison accepts.
-        SQL = "SELECT CLASS_ID,CLASS_NOTE FROM CLASSSET WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & [Str](帳本編號) & " AND CLASS_NAME = '客戶類別' ORDER BY CLASS_ID"
-        rs = New OleDb.OleDbCommand(SQL, DataDB)
-        r = rs.ExecuteReader()
+        SQL = "SELECT CLASS_ID,CLASS_NOTE FROM CLASSSET WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " AND CLASS_NAME = '客戶類別' ORDER BY CLASS_ID"
+        Cmd = New OleDb.OleDbCommand(SQL, DataDB)
+        Reader = Cmd.ExecuteReader()
         分類查詢名稱.Items.Clear()
         分類查詢代號.Items.Clear()
         分類查詢名稱.Items.Add("全部的分類")
         分類查詢代號.Items.Add("")
 
-        Do While r.Read()
-            分類查詢名稱.Items.Add(Trim(r("CLASS_NOTE")))
-            分類查詢代號.Items.Add(Trim(r("CLASS_ID")))
+        Do While Reader.Read()
+            分類查詢名稱.Items.Add(Trim(Reader("CLASS_NOTE")))
+            分類查詢代號.Items.Add(Trim(Reader("CLASS_ID")))
         Loop
         分類查詢名稱.SelectedIndex = 0
-        r.Close()
+        Reader.Close()
     End Sub
 
     Public Sub LoadCustomsData()
@@ -154,9 +154,9 @@ Public Class 視窗管理_客戶資料視窗
 
         ' An empty class code means all categories, so no CV_CLASS_ID condition is added.
         If Trim(分類查詢代號.Text) = "" Then
-            SQL = "SELECT CV_ID,CV_NAME FROM CUSTOMS WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & [Str](帳本編號) & " ORDER BY CV_ID"
+            SQL = "SELECT CV_ID,CV_NAME FROM CUSTOMS WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " ORDER BY CV_ID"
         Else
-            SQL = "SELECT CV_ID,CV_NAME FROM CUSTOMS WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & [Str](帳本編號) & " AND CV_CLASS_ID = '" & RepString(分類查詢代號.Text) & "' ORDER BY CV_ID"
+            SQL = "SELECT CV_ID,CV_NAME FROM CUSTOMS WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " AND CV_CLASS_ID = '" & RepString(分類查詢代號.Text) & "' ORDER BY CV_ID"
         End If
         CMD_DA = New OleDb.OleDbDataAdapter(SQL, DataDB)
         CMD_DA.Fill(RS, "CUSTOMS")

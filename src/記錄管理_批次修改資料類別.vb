@@ -19,9 +19,9 @@ Public Class 記錄管理_批次修改資料類別
             ' Rows with a blank record ID are left out and never updated.
             If Trim(RecID) <> "" Then
                 資料顯示.Rows.Add()
-                Dim RowCount As Double = 資料顯示.Rows.Count - 1
-                資料顯示.Rows(RowCount).Cells("記錄編號").Value = Trim(RecID)
-                資料顯示.Rows(RowCount).Cells("記錄名稱").Value = Trim(RecName)
+                Dim RowIndex As Double = 資料顯示.Rows.Count - 1
+                資料顯示.Rows(RowIndex).Cells("記錄編號").Value = Trim(RecID)
+                資料顯示.Rows(RowIndex).Cells("記錄名稱").Value = Trim(RecName)
             End If
         Next
 
@@ -34,7 +34,7 @@ Public Class 記錄管理_批次修改資料類別
         Dim sqlcom As New OleDb.OleDbCommand(SQL, DataDB)
         sqlcom.Parameters.AddWithValue("@USER_ID", 使用者代號)
         sqlcom.Parameters.AddWithValue("@ACCOUNT_ID", 帳本編號)
-        Dim rsuse As OleDb.OleDbDataReader = sqlcom.ExecuteReader()
+        Dim Reader As OleDb.OleDbDataReader = sqlcom.ExecuteReader()
 
         分類查詢名稱.Items.Clear()
         分類查詢代號.Items.Clear()
@@ -43,14 +43,14 @@ Public Class 記錄管理_批次修改資料類別
 
         ' Names and IDs are added in step, so one index names the same category in both lists;
         ' index 0 pairs the catch-all entry with an empty ID.
-        Do While rsuse.Read
-            分類查詢名稱.Items.Add(Trim(rsuse.Item("CLASS_NOTE")))
-            分類查詢代號.Items.Add(Trim(rsuse.Item("CLASS_ID")))
+        Do While Reader.Read
+            分類查詢名稱.Items.Add(Trim(Reader.Item("CLASS_NOTE")))
+            分類查詢代號.Items.Add(Trim(Reader.Item("CLASS_ID")))
         Loop
 
         分類查詢名稱.SelectedIndex = 0
 
-        rsuse.Close()
+        Reader.Close()
     End Sub
 
     ''' <summary>

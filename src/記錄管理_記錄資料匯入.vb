@@ -78,7 +78,6 @@ Public Class 記錄管理_記錄資料匯入
                     SQL = SQL & "'" & RepString(CV_CLASS_ID) & "',"
                     SQL = SQL & "'" & RepString(CV_CLASS_NOTE) & "',"
                     SQL = SQL & "'" & RepString(CV_NOTE) & "')"
-                    OLDBcmd = New OleDb.OleDbCommand(SQL, DataDB)
                 Else
                     SQL = "UPDATE CUSTOMS SET "
                     SQL = SQL & "CV_ID = '" & RepString(cv_ID) & "',"
@@ -91,7 +90,6 @@ Public Class 記錄管理_記錄資料匯入
                     SQL = SQL & "CV_CLASS_NOTE = '" & RepString(CV_CLASS_NOTE) & "',"
                     SQL = SQL & "CV_NOTE = '" & RepString(CV_NOTE) & "'"
                     SQL = SQL & " WHERE USER_ID = '" & RepString(使用者代號) & "' AND ACCOUNT_ID = " & Str(帳本編號) & " AND CV_ID = '" & RepString(cv_ID) & "'"
-                    OLDBcmd = New OleDb.OleDbCommand(SQL, DataDB)
                 End If
                 ' The reader must be closed before another command runs on the same connection.
                 OLDBrd.Close()

@@ -11,7 +11,7 @@ Public Class 記錄管理_記錄資料匯出
     Private Sub 記錄管理_記錄資料匯出_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview is on, so the form sees Enter before any control and moves focus to the next
         ' control, as Tab would.
-        If Asc(e.KeyChar) = 13 Then My.Computer.Keyboard.SendKeys("{TAB}")
+        If Asc(e.KeyChar) = Keys.Enter Then My.Computer.Keyboard.SendKeys("{TAB}")
     End Sub
 
     Private Sub 記錄管理_記錄資料匯出_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -44,7 +44,7 @@ Public Class 記錄管理_記錄資料匯出
         Command.Parameters.AddWithValue("?", Trim(記錄編號止.Text))
         DataReader = Command.ExecuteReader()
         If DataReader.Read() = True Then
-            K = CDbl(DataReader.Item("ACOUNT"))
+            K = DataReader.Item("ACOUNT")
         Else
             K = 0
         End If
@@ -111,7 +111,6 @@ Public Class 記錄管理_記錄資料匯出
             Exit Sub
         End If
         MsgBox("記錄資料匯出完成!", MsgBoxStyle.Information)
-        Exit Sub
     End Sub
 
     Private Sub 股票代號_ImeModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -21,16 +21,16 @@ Public Class 資料庫_資料庫壓縮作業
         開始壓縮.Enabled = False
         關閉退出.Enabled = False
         Me.Text = "資料庫正在壓縮中請梢後......"
-        Dim BString As String = RepString(Application.StartupPath)
+        Dim StartupFolder As String = RepString(Application.StartupPath)
         Dim NewDB As String, OldDB As String
         Dim 已移開 As Boolean = False
         ' A root startup path such as "C:\" already ends in a backslash.
-        If StrRight(BString, 1) = "\" Then
-            NewDB = BString & "Bdatabase.ddb"
-            OldDB = BString & "database.ddb"
+        If StrRight(StartupFolder, 1) = "\" Then
+            NewDB = StartupFolder & "Bdatabase.ddb"
+            OldDB = StartupFolder & "database.ddb"
         Else
-            NewDB = BString & "\Bdatabase.ddb"
-            OldDB = BString & "\database.ddb"
+            NewDB = StartupFolder & "\Bdatabase.ddb"
+            OldDB = StartupFolder & "\database.ddb"
         End If
         ' The original file is moved aside because CompactDatabase writes to a destination that
         ' must not already exist, so the compacted copy takes the original name.
@@ -38,10 +38,10 @@ Public Class 資料庫_資料庫壓縮作業
         已移開 = True
         dbe.CompactDatabase(NewDB, OldDB, , , )
         Kill(NewDB)
-        If StrRight(BString, 1) = "\" Then
-            conn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RepString(BString) & "database.ddb"
+        If StrRight(StartupFolder, 1) = "\" Then
+            conn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RepString(StartupFolder) & "database.ddb"
         Else
-            conn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RepString(BString) & "\database.ddb"
+            conn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RepString(StartupFolder) & "\database.ddb"
         End If
 
         DataDB = New OleDb.OleDbConnection(conn)
