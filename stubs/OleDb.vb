@@ -1,6 +1,7 @@
 ' Stand-in for the Jet OLE DB provider, which Linux does not have: the members the program calls,
 ' handing on to SQLite through Mono.Data.Sqlite on the file that "Data Source=" names. Compiled
 ' into the program, these classes take the place of Mono's System.Data.OleDb, which throws.
+Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
@@ -45,10 +46,17 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>
-        ''' Returns the number of rows changed.
+        ''' Returns the number of rows changed. An ALTER TABLE ... ADD that lists several columns
+        ''' adds each of them, as Jet does, one statement a column, since SQLite takes one.
         ''' </summary>
         Public Function ExecuteNonQuery() As Integer
-            Return Command.ExecuteNonQuery()
+            Dim Alter As Match = Regex.Match(Command.CommandText, "^\s*ALTER\s+TABLE\s+(\S+)\s+ADD\s+(?:COLUMN\s+)?(.*,.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If Not Alter.Success Then Return Command.ExecuteNonQuery()
+            For Each Column As String In Regex.Split(Alter.Groups(2).Value, ",(?![^(]*\))")
+                Command.CommandText = "ALTER TABLE " & Alter.Groups(1).Value & " ADD COLUMN " & Column.Trim()
+                Command.ExecuteNonQuery()
+            Next
+            Return 0
         End Function
 
         Public Sub Dispose()
